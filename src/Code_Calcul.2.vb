@@ -20,7 +20,7 @@ Partial Module code_calcul
         Dim Res As Installation = Reseau
 
         With rtf
-            Dim r As To_Rtf.RtfAnsiWriter = rtf
+            Dim r As To_Rtf.RtfAnsiTextWriter = rtf
             r.WriteStartGroup()
             .NewParagraph()
             .FontSize = 8
