@@ -48,8 +48,9 @@ Public Module Ui
         Next
     End Sub
 
-    ''' <summary>Le menu, instance par défaut comme au démarrage du programme</summary>
+    ''' <summary>Le menu, nouvelle instance par défaut comme au démarrage du programme</summary>
     Public Function Menu() As EF_ECS.frmMenu
+        EF_ECS.My.MyProject.Forms.frmMenu = Nothing
         Dim m = EF_ECS.My.MyProject.Forms.frmMenu
         m.Show()
         Application.DoEvents()
