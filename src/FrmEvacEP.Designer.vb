@@ -1136,6 +1136,7 @@ Partial Class frmEvacEP
         Me.PnTb4.Size = New System.Drawing.Size(599, 180)
         Me.PnTb4.TabIndex = 261
         'Dgv1
+        Me.Dgv1.AllowUserToAddRows = False
         Me.Dgv1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.Dgv1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column1, Me.Column2, Me.Column3, Me.Column4})
         Me.Dgv1.Location = New System.Drawing.Point(3, 3)

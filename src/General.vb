@@ -161,12 +161,10 @@ Module General
             tt = paramFile.ReadLine()                       ' lecture de la première ligne (commentaire)
             tt = paramFile.ReadLine()                       ' lecture de la ligne vide
             tt = paramFile.ReadLine()                       ' lecture de la ligne suivante (commentaire)
-            ' LectureGen lowercases the line, so Redacteur and Chantier come out in lower case.
-            Call LectureGen(tt, tl)
-            Aff.Redacteur = tl(1)
+            ' Redacteur and Chantier are taken as raw lines, like the two paths below.
+            Aff.Redacteur = tt
             tt = paramFile.ReadLine()
-            Call LectureGen(tt, tl)
-            Aff.Chantier = tl(1)
+            Aff.Chantier = tt
             tt = paramFile.ReadLine()
             ' Both paths are taken as raw lines: not lowercased, not split, and they may contain
             ' spaces.

@@ -272,6 +272,7 @@ Partial Class frmConfig
         '
         'Dgv2
         '
+        Me.Dgv2.AllowUserToAddRows = False
         Me.Dgv2.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.Dgv2.Location = New System.Drawing.Point(13, 17)
         Me.Dgv2.Name = "Dgv2"
@@ -396,6 +397,7 @@ Partial Class frmConfig
         '
         'Dgv1
         '
+        Me.Dgv1.AllowUserToAddRows = False
         Me.Dgv1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.Dgv1.Location = New System.Drawing.Point(6, 6)
         Me.Dgv1.Name = "Dgv1"

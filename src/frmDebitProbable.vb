@@ -382,7 +382,8 @@ Public Class frmDebitProbable
             Case Is > 1
                 ' Y decides between a tabulated diameter (up to and including 15) and a probable
                 ' flow (above 15). The two cases cover every value, so the labels are always set.
-                Select Case Tot_coef_utilisation
+                ' "Forcer débit probable": calcul comme partie collective quel que soit Y
+                Select Case If(ChkbDebProbEF.Checked, Double.MaxValue, Tot_coef_utilisation)
                     Case Is <= 15
                         LblCalDiam.Visible = True
                         LblDiamEF.Visible = True
@@ -819,7 +820,7 @@ Public Class frmDebitProbable
             Case Is > 1
                 ' Same split as the cold side: up to and including 15 gives a tabulated diameter,
                 ' above 15 a probable flow.
-                Select Case Coef_simult_Y_EC
+                Select Case If(ChkbDebProbEC.Checked, Double.MaxValue, Coef_simult_Y_EC)
                     Case Is <= 15
                         LblCalDiamEC.Visible = True
                         LblDiamEC.Visible = True

@@ -162,6 +162,7 @@ Partial Class frmDebitVitesse
         '
         'Dgv1
         '
+        Me.Dgv1.AllowUserToAddRows = False
         Me.Dgv1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.Dgv1.Location = New System.Drawing.Point(49, 6)
         Me.Dgv1.Name = "Dgv1"
@@ -181,6 +182,7 @@ Partial Class frmDebitVitesse
         '
         'Dgv2
         '
+        Me.Dgv2.AllowUserToAddRows = False
         Me.Dgv2.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.Dgv2.Location = New System.Drawing.Point(57, 6)
         Me.Dgv2.Name = "Dgv2"
@@ -199,6 +201,7 @@ Partial Class frmDebitVitesse
         '
         'Dgv3
         '
+        Me.Dgv3.AllowUserToAddRows = False
         Me.Dgv3.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.Dgv3.Location = New System.Drawing.Point(57, 6)
         Me.Dgv3.Name = "Dgv3"
@@ -217,6 +220,7 @@ Partial Class frmDebitVitesse
         '
         'Dgv4
         '
+        Me.Dgv4.AllowUserToAddRows = False
         Me.Dgv4.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.Dgv4.Location = New System.Drawing.Point(57, 6)
         Me.Dgv4.Name = "Dgv4"
@@ -235,6 +239,7 @@ Partial Class frmDebitVitesse
         '
         'Dgv5
         '
+        Me.Dgv5.AllowUserToAddRows = False
         Me.Dgv5.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.Dgv5.Location = New System.Drawing.Point(98, 6)
         Me.Dgv5.Name = "Dgv5"

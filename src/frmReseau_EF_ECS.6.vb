@@ -829,4 +829,54 @@ Partial Public Class frmReseau_EF_ECS
 
 #End Region
 
+#Region "Aide"
+
+    Private Sub BtnHlpOnglet_Exutoire_Click(sender As Object, e As EventArgs) Handles BtnHlpOnglet_Exutoire.Click
+        Dim frmAide1 As New frmAide
+        FichierAide = 14
+        frmAide1.Show()
+    End Sub
+    Private Sub BtnHlpVlimit_Click(sender As Object, e As EventArgs) Handles BtnHlpVlimit.Click
+        Dim frmAide1 As New frmAide
+        FichierAide = 15
+        frmAide1.Show()
+    End Sub
+    Private Sub BtnHlpTuyauterie_Click(sender As Object, e As EventArgs) Handles BtnHlpTuyauterie.Click
+        Dim frmAide1 As New frmAide
+        FichierAide = 16
+        frmAide1.Show()
+    End Sub
+    Private Sub BtnHlpDiamImpose_Click(sender As Object, e As EventArgs) Handles BtnHlpDiamImpose.Click
+        Dim frmAide1 As New frmAide
+        FichierAide = 17
+        frmAide1.Show()
+    End Sub
+    Private Sub BtnHlpDebitImpose_Click(sender As Object, e As EventArgs) Handles BtnHlpDebitImpose.Click
+        Dim frmAide1 As New frmAide
+        FichierAide = 18
+        frmAide1.Show()
+    End Sub
+    Private Sub BtnHlpLongDevelop_Click(sender As Object, e As EventArgs) Handles BtnHlpLongDevelop.Click
+        Dim frmAide1 As New frmAide
+        FichierAide = 19
+        frmAide1.Show()
+    End Sub
+    Private Sub BtnHlpHp_Click(sender As Object, e As EventArgs) Handles BtnHlpHp.Click
+        Dim frmAide1 As New frmAide
+        FichierAide = 20
+        frmAide1.Show()
+    End Sub
+    Private Sub BtnHlpPdcECEF_Click(sender As Object, e As EventArgs) Handles BtnHlpPdcECEF.Click
+        Dim frmAide1 As New frmAide
+        FichierAide = 1
+        frmAide1.Show()
+    End Sub
+    Private Sub BtnHlpdtu1988CoefCorrecteur_Click(sender As Object, e As EventArgs) Handles BtnHlpdtu1988CoefCorrecteur.Click
+        Dim frmAide1 As New frmAide
+        FichierAide = 9
+        frmAide1.Show()
+    End Sub
+
+#End Region
+
 End Class
