@@ -120,7 +120,7 @@ Partial Module code_calcul
         Try
             ' image EP tronconique
             Dim env = System.IO.Directory.GetCurrentDirectory()
-            Dim img As System.Drawing.Image = System.Drawing.Image.FromFile(env.ToString & "\Images\Entrée tronconique.png")
+            Dim img As System.Drawing.Image = System.Drawing.Image.FromFile(IO.Path.Combine(env, "Images", "Entrée tronconique.png"))
             rtf_calcul.InsertImage(img)
         Catch EX As Exception
             msgErr = "Le logiciel n'a pas pu chargé l'image correspondante." & System.Environment.NewLine &
@@ -148,14 +148,14 @@ Partial Module code_calcul
 
         ' File.WriteAllText replaces an existing file, so a second note that gets the same
         ' timestamped name overwrites the first.
-        note_de_calcul = "Ndc_EP_" & Mise_en_Forme(Date.Now) & ".rtf"
+        note_de_calcul = Aff.msgResult & "\Ndc_EP_" & Mise_en_Forme(Date.Now) & ".rtf"
         ' Generate must run before sw.ToString, or the RTF text is incomplete.
         rtf_calcul.Generate()
 
         Dim ndc As String = sw.ToString
         ' The folder Aff.msgResult must already exist. WriteAllText does not create it, and an
         ' exception from it is not caught here.
-        IO.File.WriteAllText(Aff.msgResult & "\" & note_de_calcul, ndc)
+        IO.File.WriteAllText(note_de_calcul, ndc)
 
     End Sub
 

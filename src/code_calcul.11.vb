@@ -292,12 +292,12 @@ Partial Module code_calcul
         '- Edition de la note de calcul au 'Tableau de résultats'
         '---------------------------------------------------------------------
         If Editeur Then
-            note_de_calcul = "Ndc_EP_" & Mise_en_Forme(System.DateTime.Now) & ".rtf"
+            note_de_calcul = Aff.msgResult & "\Ndc_EP_" & Mise_en_Forme(System.DateTime.Now) & ".rtf"
             ' Generate is called before str_sortie is read, and every write point keeps that
             ' order.
             w.Generate()
             Dim sortie As String = str_sortie.ToString()
-            System.IO.File.WriteAllText(Aff.msgResult & "\" & note_de_calcul, sortie)
+            System.IO.File.WriteAllText(note_de_calcul, sortie)
         End If
     End Sub
 
@@ -530,7 +530,7 @@ Partial Module code_calcul
             w.EndCell()
             w.DeclareCell(1000, &HFF000000, RtfAnsiTextWriter.VerticalAlign.Top, 10, 10, 10, 10)
             w.BeginCell(True)
-            w.WriteString(Diam_Col(0).ToString("##0.0"))
+            w.WriteString((Diam_Col(0) * 1000).ToString("##0.0"))
             w.EndCell()
             w.DeclareCell(1000, &HFF000000, RtfAnsiTextWriter.VerticalAlign.Top, 10, 10, 10, 10)
             w.BeginCell(True)
@@ -538,9 +538,8 @@ Partial Module code_calcul
             w.EndCell()
             w.DeclareCell(1000, &HFF000000, RtfAnsiTextWriter.VerticalAlign.Top, 10, 10, 10, 10)
             w.BeginCell(True)
-            ' libel_diametre_PVC is given metres, while Diam_Col is in millimetres as the column
-            ' header states.
-            w.WriteString(libel_diametre_PVC(Diam_Col(0) / 1000.0#))
+            ' libel_diametre_PVC is given metres, like Diam_Col; the column shows millimetres.
+            w.WriteString(libel_diametre_PVC(Diam_Col(0)))
             w.EndCell()
             w.EndRow()
         Else
@@ -557,7 +556,7 @@ Partial Module code_calcul
                 w.EndCell()
                 w.DeclareCell(1000, &HFF000000, RtfAnsiTextWriter.VerticalAlign.Top, 10, 10, 10, 10)
                 w.BeginCell(True)
-                w.WriteString(Diam_Col(i).ToString("##0.0"))
+                w.WriteString((Diam_Col(i) * 1000).ToString("##0.0"))
                 w.EndCell()
                 w.DeclareCell(1000, &HFF000000, RtfAnsiTextWriter.VerticalAlign.Top, 10, 10, 10, 10)
                 w.BeginCell(True)
@@ -565,7 +564,7 @@ Partial Module code_calcul
                 w.EndCell()
                 w.DeclareCell(1000, &HFF000000, RtfAnsiTextWriter.VerticalAlign.Top, 10, 10, 10, 10)
                 w.BeginCell(True)
-                w.WriteString(libel_diametre_PVC(Diam_Col(i) / 1000.0#))
+                w.WriteString(libel_diametre_PVC(Diam_Col(i)))
                 w.EndCell()
                 w.EndRow()
             Next i
@@ -579,10 +578,10 @@ Partial Module code_calcul
         '- Edition de la note de calcul au 'Tableau de résultats'
         '---------------------------------------------------------------------
         If Editeur Then
-            note_de_calcul = "Ndc_EP_" & Mise_en_Forme(System.DateTime.Now) & ".rtf"
+            note_de_calcul = Aff.msgResult & "\Ndc_EP_" & Mise_en_Forme(System.DateTime.Now) & ".rtf"
             w.Generate()
             Dim sortie As String = str_sortie.ToString()
-            System.IO.File.WriteAllText(Aff.msgResult & "\" & note_de_calcul, sortie)
+            System.IO.File.WriteAllText(note_de_calcul, sortie)
         End If
 
     End Sub

@@ -653,6 +653,8 @@ Partial Module code_calcul
         For k = 0 To T_PVC.Øint.Count - 1
             If Diam <= T_PVC.Øint(k) Then Exit For
         Next
+        ' Au-delà du plus grand tube, aucun tube ne convient
+        If k = T_PVC.Nom.Count Then Return "> " & T_PVC.Nom(k - 1)
 
         libel_diametre_PVC = T_PVC.Nom(k).ToString
 

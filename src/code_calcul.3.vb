@@ -122,7 +122,7 @@ Partial Module code_calcul
         Try
             ' The path is relative to the current directory, not the executable's folder. Any load
             ' failure is swallowed, and the report continues without the diagram.
-            Dim img As Image = Image.FromFile((IO.Directory.GetCurrentDirectory.ToString + "\Images\schema_Bcl.png"))
+            Dim img As Image = Image.FromFile(IO.Path.Combine(IO.Directory.GetCurrentDirectory, "Images", "schema_Bcl.png"))
             rtf.InsertImage(img)
 
         Catch ex As Exception

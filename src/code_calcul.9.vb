@@ -301,11 +301,11 @@ Partial Module code_calcul
         ''''''''''''''''''''''''''''''''''''''''''''''''''''
         '       Edition de la note de calcul
         ''''''''''''''''''''''''''''''''''''''''''''''''''''
-        Note_de_Calcul = "Ndc_EP_" & Mise_en_Forme(Now) & ".rtf"
+        Note_de_Calcul = Aff.msgResult & "\Ndc_EP_" & Mise_en_Forme(Now) & ".rtf"
         rtf.Generate()
         Resultat = sw.ToString()
         System.IO.File.WriteAllText(
-            Aff.msgResult & "\" & Note_de_Calcul,
+            Note_de_Calcul,
             Resultat)
 
     End Sub
@@ -579,11 +579,11 @@ Partial Module code_calcul
         ''''''''''''''''''''''''''''''''''''''''''''''''''''
         '       Edition de la note de calcul
         ''''''''''''''''''''''''''''''''''''''''''''''''''''
-        note_de_calcul = "Ndc_EP_" & Mise_en_Forme(Now) & ".rtf"
+        note_de_calcul = Aff.msgResult & "\Ndc_EP_" & Mise_en_Forme(Now) & ".rtf"
         rtf.Generate()
         resultat = sw.ToString()
         System.IO.File.WriteAllText(
-            Aff.msgResult & "\" & note_de_calcul,
+            note_de_calcul,
             resultat)
     End Sub
 

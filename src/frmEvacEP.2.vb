@@ -730,11 +730,10 @@ Partial Public Class frmEvacEP
                 '======================================
                 .Item(0, 0).Value = penteconduit.ToString("#,##0.0")
                 .Item(1, 0).Value = debit.ToString("#,##0.0")
-                .Item(2, 0).Value = Diam_col(0).ToString("#,##0")
+                .Item(2, 0).Value = (Diam_col(0) * 1000).ToString("#,##0")
                 .Item(3, 0).Value = V_col(0).ToString("#,##0.0")
-                ' libel_diametre_PVC is given metres, so the millimetre diameter is divided by
-                ' 1000; for example 100 mm is passed as 0.1.
-                .Item(4, 0).Value = code_calcul.libel_diametre_PVC(Diam_col(0) / 1000).ToString
+                ' Diam_col is in metres, as libel_diametre_PVC expects, and shown in millimetres.
+                .Item(4, 0).Value = code_calcul.libel_diametre_PVC(Diam_col(0)).ToString
 
             End With
         Else
@@ -763,9 +762,9 @@ Partial Public Class frmEvacEP
                     ' 5.
                     .Item(0, i).Value = (i + 1).ToString
                     .Item(1, i).Value = debit.ToString("#,##0.0")
-                    .Item(2, i).Value = Diam_col(i + 1).ToString("#,##0")
+                    .Item(2, i).Value = (Diam_col(i + 1) * 1000).ToString("#,##0")
                     .Item(3, i).Value = V_col(i + 1).ToString("#,##0.0")
-                    .Item(4, i).Value = code_calcul.libel_diametre_PVC(Diam_col(i + 1) / 1000).ToString
+                    .Item(4, i).Value = code_calcul.libel_diametre_PVC(Diam_col(i + 1)).ToString
                 Next i
             End With
         End If

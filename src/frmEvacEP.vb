@@ -34,7 +34,7 @@ Partial Public Class frmEvacEP
     Friend WithEvents RbtnTB4Unitaire As System.Windows.Forms.RadioButton
 
     'Effacement de la saisie
-    Private Sub frmEvacEP_Load(sender As Object, e As EventArgs)
+    Private Sub frmEvacEP_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         '********************
         ' ONGLET 1
