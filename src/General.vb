@@ -368,12 +368,14 @@ Module General
                 Fich.Close()
             End If
         End Try
-        ' XML files go to Aff.msgData under the names just written to the index file.
-        Call SerializeSysKeys(Aff.msgData & "\" & a_data & ".xml", Reseau)            '  Sauvegarde des données du réseau
+        ' XML files go beside the index file, where DeSerializeData reads them, under the names
+        ' just written to it.
+        Dim Dossier As String = System.IO.Path.GetDirectoryName(Aff.FileName)
+        Call SerializeSysKeys(Dossier & "\" & a_data & ".xml", Reseau)            '  Sauvegarde des données du réseau
         If (i = 1) Then
-            Call SerializeSysKeys(Aff.msgData & "\" & a_exutoire & ".xml", Exutoires)    '  Sauvegarde des données des exutoires
+            Call SerializeSysKeys(Dossier & "\" & a_exutoire & ".xml", Exutoires)    '  Sauvegarde des données des exutoires
         End If
-        Call SerializeSysKeys(Aff.msgData & "\" & a_aff & ".xml", Aff)             '  Sauvegarde des données de l'affaire
+        Call SerializeSysKeys(Dossier & "\" & a_aff & ".xml", Aff)             '  Sauvegarde des données de l'affaire
     End Sub
 
     Private Sub SerializeSysKeys(ByVal Path As String, ByVal Objet As Object)

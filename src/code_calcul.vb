@@ -304,6 +304,8 @@ Partial Module code_calcul
                 i = General.Reseau._Tuyau(icamont).Tronçon_Amont(0)
 
                 i -= 1
+                ' A Tronçon_Amont of 0 marks the root: the riser reaches it with no collector.
+                If i < 0 Then Exit Do
 
                 Dim troncon As Tuyau = General.Reseau._Tuyau(i)
 

@@ -3,7 +3,7 @@ Partial Public Class frmReseau_EF_ECS
 
   '------------------------- EVENEMENTS -------------------------
 
-  Private Sub BtnExutMoins_Click(sender As Object, e As EventArgs)
+  Private Sub BtnExutMoins_Click(sender As Object, e As EventArgs) Handles BtnExutMoins.Click
     Dim num_exutoire As Integer
     Dim Exut As New Exutoire()
     Dim Lecture_OK As Boolean = True
@@ -52,7 +52,7 @@ Partial Public Class frmReseau_EF_ECS
     lblNbExut.Text = "Nombre total d'exutoire(s) renseigné(s): " & General.Exutoires.Count
   End Sub
 
-  Private Sub BtnExutPlus_Click(sender As Object, e As EventArgs)
+  Private Sub BtnExutPlus_Click(sender As Object, e As EventArgs) Handles BtnExutPlus.Click
     Dim num_exutoire As Integer
     Dim Exut As New Exutoire()
     Dim Lecture_OK As Boolean = True

@@ -19,7 +19,7 @@ Partial Public Class frmReseau_EF_ECS
     ''' row has a selection. A newly shown row starts at a count of 1, and an already visible row is
     ''' left as it is.
     ''' </summary>
-    Private Sub Btn1Plus_Click(sender As Object, e As EventArgs)
+    Private Sub Btn1Plus_Click(sender As Object, e As EventArgs) Handles Btn1Plus.Click
 
         If Cb1App.SelectedIndex = -1 Then
             MessageBox.Show("Aucun élément n'a été sélectionné dans la liste des appareils.", "Onglet Exutoire", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -40,7 +40,7 @@ Partial Public Class frmReseau_EF_ECS
     ''' Hiding keeps the row's selection. A later "+" shows it again with that selection but resets
     ''' the count to 1.
     ''' </summary>
-    Private Sub Btn2Moins_Click(sender As Object, e As EventArgs)
+    Private Sub Btn2Moins_Click(sender As Object, e As EventArgs) Handles Btn2Moins.Click
         Btn2Moins.Hide()
         Btn2Plus.Hide()
         Lbl2.Hide()
@@ -49,7 +49,7 @@ Partial Public Class frmReseau_EF_ECS
         Nud2.Hide()
     End Sub
 
-    Private Sub Btn2Plus_Click(sender As Object, e As EventArgs)
+    Private Sub Btn2Plus_Click(sender As Object, e As EventArgs) Handles Btn2Plus.Click
         If Cb2App.SelectedIndex = -1 Then
             MessageBox.Show("Aucun élément n'a été sélectionné dans la liste des appareils.", "Onglet Exutoire", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
@@ -65,7 +65,7 @@ Partial Public Class frmReseau_EF_ECS
         End If
     End Sub
 
-    Private Sub Btn3Moins_Click(sender As Object, e As EventArgs)
+    Private Sub Btn3Moins_Click(sender As Object, e As EventArgs) Handles Btn3Moins.Click
         Btn3Moins.Hide()
         Btn3Plus.Hide()
         lbl3.Hide()
@@ -74,7 +74,7 @@ Partial Public Class frmReseau_EF_ECS
         Nud3.Hide()
     End Sub
 
-    Private Sub Btn3Plus_Click(sender As Object, e As EventArgs)
+    Private Sub Btn3Plus_Click(sender As Object, e As EventArgs) Handles Btn3Plus.Click
         If Cb3App.SelectedIndex = -1 Then
             MessageBox.Show("Aucun élément n'a été sélectionné dans la liste des appareils.", "Onglet Exutoire", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
@@ -90,7 +90,7 @@ Partial Public Class frmReseau_EF_ECS
         End If
     End Sub
 
-    Private Sub Btn4Moins_Click(sender As Object, e As EventArgs)
+    Private Sub Btn4Moins_Click(sender As Object, e As EventArgs) Handles Btn4Moins.Click
         Btn4Moins.Hide()
         Btn4Plus.Hide()
         Lbl4.Hide()
@@ -99,7 +99,7 @@ Partial Public Class frmReseau_EF_ECS
         Nud4.Hide()
     End Sub
 
-    Private Sub Btn4Plus_Click(sender As Object, e As EventArgs)
+    Private Sub Btn4Plus_Click(sender As Object, e As EventArgs) Handles Btn4Plus.Click
         If Cb4App.SelectedIndex = -1 Then
             MessageBox.Show("Aucun élément n'a été sélectionné dans la liste des appareils.", "Onglet Exutoire", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
@@ -115,7 +115,7 @@ Partial Public Class frmReseau_EF_ECS
         End If
     End Sub
 
-    Private Sub Btn5Moins_Click(sender As Object, e As EventArgs)
+    Private Sub Btn5Moins_Click(sender As Object, e As EventArgs) Handles Btn5Moins.Click
         Btn5Moins.Hide()
         Btn5Plus.Hide()
         Lbl5.Hide()
@@ -124,7 +124,7 @@ Partial Public Class frmReseau_EF_ECS
         Nud5.Hide()
     End Sub
 
-    Private Sub Btn5Plus_Click(sender As Object, e As EventArgs)
+    Private Sub Btn5Plus_Click(sender As Object, e As EventArgs) Handles Btn5Plus.Click
         If Cb5App.SelectedIndex = -1 Then
             MessageBox.Show("Aucun élément n'a été sélectionné dans la liste des appareils.", "Onglet Exutoire", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
@@ -141,7 +141,7 @@ Partial Public Class frmReseau_EF_ECS
         End If
     End Sub
 
-    Private Sub Btn6Moins_Click(sender As Object, e As EventArgs)
+    Private Sub Btn6Moins_Click(sender As Object, e As EventArgs) Handles Btn6Moins.Click
         Btn6Moins.Hide()
         Btn6Plus.Hide()
         Lbl6.Hide()
@@ -150,7 +150,7 @@ Partial Public Class frmReseau_EF_ECS
         Nud6.Hide()
     End Sub
 
-    Private Sub Btn6Plus_Click(sender As Object, e As EventArgs)
+    Private Sub Btn6Plus_Click(sender As Object, e As EventArgs) Handles Btn6Plus.Click
         If Cb6App.SelectedIndex = -1 Then
             MessageBox.Show("Aucun élément n'a été sélectionné dans la liste des appareils.", "Onglet Exutoire", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
@@ -166,7 +166,7 @@ Partial Public Class frmReseau_EF_ECS
         End If
     End Sub
 
-    Private Sub Btn7Moins_Click(sender As Object, e As EventArgs)
+    Private Sub Btn7Moins_Click(sender As Object, e As EventArgs) Handles Btn7Moins.Click
         Btn7Moins.Hide()
         Btn7Plus.Hide()
         Lbl7.Hide()
@@ -175,7 +175,7 @@ Partial Public Class frmReseau_EF_ECS
         Nud7.Hide()
     End Sub
 
-    Private Sub Btn7Plus_Click(sender As Object, e As EventArgs)
+    Private Sub Btn7Plus_Click(sender As Object, e As EventArgs) Handles Btn7Plus.Click
         If Cb7App.SelectedIndex = -1 Then
             MessageBox.Show("Aucun élément n'a été sélectionné dans la liste des appareils.", "Onglet Exutoire", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
@@ -193,7 +193,7 @@ Partial Public Class frmReseau_EF_ECS
         End If
     End Sub
 
-    Private Sub Btn8Moins_Click(sender As Object, e As EventArgs)
+    Private Sub Btn8Moins_Click(sender As Object, e As EventArgs) Handles Btn8Moins.Click
         Btn8Moins.Hide()
         Lbl8.Hide()
         lblnb8.Hide()
@@ -222,22 +222,23 @@ Partial Public Class frmReseau_EF_ECS
         If numExut <= Exutoires.Count Then
             Exutoires.RemoveAt(numExut - 1)
             'Je n'incrémente pas numExut pour ne pas avoir de plantage numExut = Exutoires.count..
-            LblExut.Text = (numExut - 1).ToString
+            LblExut.Text = Math.Max(numExut - 1, 1).ToString
             '... lorsque le dernier exutoire est supprimé
             If numExut > 1 Then
-                ' When outlet 1 is removed, number 1 is shown again, which is the outlet that
-                ' moved into index 0.
                 Affichage_Exutoire_NON_vierge(numExut - 1)
-            Else : Affichage_Exutoire_NON_vierge(1)
+            ElseIf Exutoires.Count > 0 Then
+                ' When outlet 1 is removed, number 1 is shown again, which is the outlet that
+                ' moved into index 0; with no outlet left, a blank one.
+                Affichage_Exutoire_NON_vierge(1)
+            Else : Affichage_Exutoire_vierge()
             End If
         Else
-            LblExut.Text = (numExut - 1).ToString
-            ' Stepping back to outlet 1 hides the minus button, since no outlet comes before it.
-            If numExut - 1 = 1 Then
-                BtnExutMoins.Hide()
-            End If
-            Affichage_Exutoire_NON_vierge(numExut - 1)
+            LblExut.Text = Math.Max(numExut - 1, 1).ToString
+            If numExut > 1 Then Affichage_Exutoire_NON_vierge(numExut - 1) Else Affichage_Exutoire_vierge()
         End If
+        ' Stepping back to outlet 1 hides the minus button, since no outlet comes before it.
+        If LblExut.Text = "1" Then BtnExutMoins.Hide()
+        lblNbExut.Text = "Nombre total d'exutoire(s) renseigné(s): " & Exutoires.Count
     End Sub
 
     ''' <summary>
@@ -263,7 +264,7 @@ Partial Public Class frmReseau_EF_ECS
     ''' sections, 2 network characteristics, 3 common losses. Reordering the tabs breaks this
     ''' mapping.
     ''' </summary>
-    Private Sub Tc1_Enter(sender As Object, e As EventArgs)
+    Private Sub Tc1_Enter(sender As Object, e As EventArgs) Handles Tc1.SelectedIndexChanged
 
         'Attention pour que la routine soit efficace, l'onglet AffichageResultat doit être toujours à
         'l'onglet.index = Tc1.TabPages.Count - 1
@@ -303,7 +304,7 @@ Partial Public Class frmReseau_EF_ECS
     ''' Validates and saves the tab being left. A failed read sends the user back by reselecting
     ''' that tab. Case 1 saves nothing here, because sections are saved by the section +/- buttons.
     ''' </summary>
-    Private Sub TabControl1_Deselecting(sender As Object, e As TabControlCancelEventArgs)
+    Private Sub TabControl1_Deselecting(sender As Object, e As TabControlCancelEventArgs) Handles Tc1.Deselecting
         Dim verif As Boolean = True
 
         Select Case e.TabPageIndex
@@ -343,6 +344,8 @@ Partial Public Class frmReseau_EF_ECS
                         Exutoires(numExut - 1)._Timbre_Office_nb = Exutoire._Timbre_Office_nb
                         Exutoires(numExut - 1)._Bac_a_Laver_nb = Exutoire._Bac_a_Laver_nb
                         Exutoires(numExut - 1)._Urinoir_nb = Exutoire._Urinoir_nb
+                        Exutoires(numExut - 1)._Poste_eau_nb = Exutoire._Poste_eau_nb
+                        Exutoires(numExut - 1)._lavabo_Coll_nb = Exutoire._lavabo_Coll_nb
                     End If
 
                 Catch ex As Exception
@@ -389,7 +392,7 @@ Partial Public Class frmReseau_EF_ECS
     ''' anything changes, the grid included. The grid is cleared only after the read, because
     ''' Lecture_Reseau_Geom takes the fixture rows from it.
     ''' </summary>
-    Private Sub BtnTrMoins_Click(sender As Object, e As EventArgs)
+    Private Sub BtnTrMoins_Click(sender As Object, e As EventArgs) Handles BtnTrMoins.Click
 
         'Une petite clarification s'impose,
         '-l'indexof (n°i) commence à 0  contrairement
@@ -414,6 +417,7 @@ Partial Public Class frmReseau_EF_ECS
                 'Enregistrement d'un tronçon qui a été modifié
                 ._Tuyau(num_Tc - 1).Hp = Tronçon.Hp
                 ._Tuyau(num_Tc - 1).L = Tronçon.L
+                ._Tuyau(num_Tc - 1).PdcLoc = Tronçon.PdcLoc
                 ._Tuyau(num_Tc - 1).Mat = Tronçon.Mat
                 ._Tuyau(num_Tc - 1).Vlimit = Tronçon.Vlimit
                 ._Tuyau(num_Tc - 1).Øimposée = Tronçon.Øimposée
@@ -473,7 +477,7 @@ Partial Public Class frmReseau_EF_ECS
     ''' Saves the current section, then advances. Unlike the minus button, fixture rows are copied
     ''' back only when "several" installations is checked.
     ''' </summary>
-    Private Sub BtnTrPlus_Click(sender As Object, e As EventArgs)
+    Private Sub BtnTrPlus_Click(sender As Object, e As EventArgs) Handles BtnTrPlus.Click
 
         'Une petite clarification s'impose: voir la même sub de btnTrMoins pour plus de détails..
 
@@ -500,6 +504,7 @@ Partial Public Class frmReseau_EF_ECS
                 'Enregistrement d'un tronçon qui a été modifié
                 ._Tuyau(num_Tc - 1).Hp = Tronçon.Hp
                 ._Tuyau(num_Tc - 1).L = Tronçon.L
+                ._Tuyau(num_Tc - 1).PdcLoc = Tronçon.PdcLoc
                 ._Tuyau(num_Tc - 1).Mat = Tronçon.Mat
                 ._Tuyau(num_Tc - 1).Vlimit = Tronçon.Vlimit
                 ._Tuyau(num_Tc - 1).Øimposée = Tronçon.Øimposée
@@ -758,10 +763,10 @@ Partial Public Class frmReseau_EF_ECS
                         '(cas Exutoire identique ou aucun exutoire, l'objet tronçon ne possède pas de valeur, de ce fait
                         'le comptage = 0 donc aucune valeur à effacer)
                         If .Exut_nbType.Count >= 1 Then
-                            For idx As Integer = 0 To .Exut_nbType.Count - 1
-                                .Exut_nbType.Remove(idx)
-                                .Exut_Type.Remove(idx)
-                                .Exut_Mat.Remove(idx)
+                            For idx As Integer = .Exut_nbType.Count - 1 To 0 Step -1
+                                .Exut_nbType.RemoveAt(idx)
+                                .Exut_Type.RemoveAt(idx)
+                                .Exut_Mat.RemoveAt(idx)
                             Next idx
                         End If
                     End With ' Tuyau
@@ -852,9 +857,9 @@ Partial Public Class frmReseau_EF_ECS
                 'Modif du données
                 With ._Tuyau(numTuyau - 1)
                     If .Exut_nbType.Count >= numLigne + 1 Then
-                        .Exut_nbType.Remove(numLigne)
-                        .Exut_Type.Remove(numLigne)
-                        .Exut_Mat.Remove(numLigne)
+                        .Exut_nbType.RemoveAt(numLigne)
+                        .Exut_Type.RemoveAt(numLigne)
+                        .Exut_Mat.RemoveAt(numLigne)
                     End If
                 End With
             End If

@@ -215,19 +215,22 @@ Partial Public Class frmReseau_EF_ECS
         If i <= General.Reseau._Tuyau.Count Then
             General.Reseau._Tuyau.RemoveAt(i - 1)
 
-            LblTronçon.Text = (i - 1).ToString
+            LblTronçon.Text = Math.Max(i - 1, 1).ToString
             If i > 1 Then
                 Affichage_Tronçon_NON_Vierge(i - 1)
-            Else
+            ElseIf General.Reseau._Tuyau.Count > 0 Then
                 ' After the first section is deleted, the former second section becomes number 1
-                ' and is shown.
+                ' and is shown; with no section left, a blank one.
                 Affichage_Tronçon_NON_Vierge(1)
+            Else
+                Affichage_Tronçon_Vierge(1)
             End If
         Else
-            LblTronçon.Text = (i - 1).ToString
-            If (i - 1) = 1 Then BtnTrMoins.Hide()
-            Affichage_Tronçon_NON_Vierge(i - 1)
+            LblTronçon.Text = Math.Max(i - 1, 1).ToString
+            If i > 1 Then Affichage_Tronçon_NON_Vierge(i - 1) Else Affichage_Tronçon_Vierge(1)
         End If
+        If LblTronçon.Text = "1" Then BtnTrMoins.Hide()
+        lblnbTronçon.Text = "Nombre de tronçons renseignés: " & General.Reseau._Tuyau.Count
 
     End Sub
 
@@ -303,7 +306,7 @@ Partial Public Class frmReseau_EF_ECS
             If RbtnCoefSimultDTU.Checked Then
                 If RbtnCoefHotel.Checked Then .Ycoef = 1.25
                 If RbtnCoefHabitation.Checked Then .Ycoef = 1
-                If RbtnCoefSimultAutre.Checked Then
+                If RbtnCoefEcole.Checked Then
                     If gestionderreur(TxtCoefCorrectAutre) Then
                         .Ycoef = CDbl(TxtCoefCorrectAutre.Text)
                     Else
@@ -517,7 +520,7 @@ Partial Public Class frmReseau_EF_ECS
     ''' All four tabs are read in order, and saving stops at the first tab that fails. Data already
     ''' read from earlier tabs stays in memory.
     ''' </summary>
-    Private Sub BtnSauvegarde_Click(sender As Object, e As EventArgs)
+    Private Sub BtnSauvegarde_Click(sender As Object, e As EventArgs) Handles BtnSauvegarde.Click
         Dim Verif As Boolean = True
         Try
             With SaveFileDialog1
@@ -632,6 +635,9 @@ Partial Public Class frmReseau_EF_ECS
         Dim TT As Tuyau = New Tuyau
         Dim ii As Integer
 
+        ' The blank section shown after the last stored one is not a section.
+        If CInt(LblTronçon.Text) > General.Reseau._Tuyau.Count And General.Reseau._Tuyau.Count > 0 And TxtL.Text = String.Empty Then Return
+
         'Lecture
         Lecture_Reseau_Geom(TT, Verif)
         If Not Verif Then Return
@@ -649,6 +655,10 @@ Partial Public Class frmReseau_EF_ECS
                 '-----------------------------------------------
                 ._Tuyau.Item(ii - 1).Hp = TT.Hp
                 ._Tuyau.Item(ii - 1).L = TT.L
+                ._Tuyau.Item(ii - 1).PdcLoc = TT.PdcLoc
+                ._Tuyau.Item(ii - 1).Exut_nbType = TT.Exut_nbType
+                ._Tuyau.Item(ii - 1).Exut_Type = TT.Exut_Type
+                ._Tuyau.Item(ii - 1).Exut_Mat = TT.Exut_Mat
                 ._Tuyau.Item(ii - 1).Mat = TT.Mat
                 ._Tuyau.Item(ii - 1).Vlimit = TT.Vlimit
                 ._Tuyau.Item(ii - 1).Øimposée = TT.Øimposée
@@ -669,16 +679,11 @@ Partial Public Class frmReseau_EF_ECS
 #Region "Btn Dialogue"
 
     ''' <summary>
-    ''' The project in memory is reset before the dialog opens, so cancelling leaves an empty
-    ''' project.
+    ''' The project in memory is reset once a file is chosen, so cancelling keeps it.
     ''' </summary>
-    Private Sub BtnFichier_Click(sender As Object, e As EventArgs)
+    Private Sub BtnFichier_Click(sender As Object, e As EventArgs) Handles BtnFichier.Click
 
         Dim Verif As Boolean = True
-        Reseau = New Installation
-        Aff = New clsAffaire
-        Exutoires.Clear()
-        Variables_generales()
 
         'Récupération des données dans un fichier
         Try
@@ -706,6 +711,10 @@ Partial Public Class frmReseau_EF_ECS
                 .ReadOnlyChecked = False
                 If .ShowDialog = Windows.Forms.DialogResult.OK Then
                     If Not .FileName = "" Then
+                        Reseau = New Installation
+                        Aff = New clsAffaire
+                        Exutoires.Clear()
+                        Variables_generales()
                         Aff.FileName = OpenFileDialog1.FileName
                         Dim tt As String = Aff.FileName
                         Dim Racine As String = String.Empty
@@ -737,7 +746,7 @@ Partial Public Class frmReseau_EF_ECS
     End Sub
 
     ''' <summary>
-    ''' Splits a path at the last backslash. For "C:\p\a.txt", toto becomes "a.txt" and Racine
+    ''' Splits a path at the last backslash (or slash, as Mono returns). For "C:\p\a.txt", toto becomes "a.txt" and Racine
     ''' becomes "C:\p\". Without a backslash, toto is unchanged and Racine is empty.
     ''' </summary>
     Private Sub Lecture_chaine(ByRef toto As String, ByRef Racine As String)
@@ -750,7 +759,7 @@ Partial Public Class frmReseau_EF_ECS
             toto = Trim(toto)
             longue_File = Len(toto)
             longue_Chaine = longue_File
-            iposit = InStrRev(toto, "\")
+            iposit = Math.Max(InStrRev(toto, "\"), InStrRev(toto, "/"))
             longue_Petit = longue_File - iposit
             xx = toto
             longue_Chaine -= longue_Petit
@@ -765,7 +774,7 @@ Partial Public Class frmReseau_EF_ECS
     ''' Only the tab currently selected is read before the calculation. The other tabs keep whatever
     ''' is already in memory.
     ''' </summary>
-    Private Sub BtnCalcul_Click(sender As Object, e As EventArgs)
+    Private Sub BtnCalcul_Click(sender As Object, e As EventArgs) Handles BtnCalcul.Click
         Dim Verif As Boolean = True
         Try
 
@@ -825,6 +834,69 @@ Partial Public Class frmReseau_EF_ECS
 
     Private Sub Verification_Coherence_Geometrique(ByRef Verif As Boolean)
         General.Reseau.Initialisation_Distribution()
+    End Sub
+
+#End Region
+
+#Region "Chargement, édition et effacement"
+
+    ''' <summary>
+    ''' Opens on outlet 1 (blank or stored) and a blank section 1, with the title of the network
+    ''' type chosen in the menu.
+    ''' </summary>
+    Private Sub frmReseau_EF_ECS_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Select Case Reseau.Modele_Calcul
+            Case EF_ECS.Modele_de_Calcul.EauFroide
+                Text = "Dimensionnement réseau eau froide sanitaire : [aucun fichier chargé ]"
+            Case EF_ECS.Modele_de_Calcul.EauChaude
+                Text = "Dimensionnement réseau eau chaude sanitaire : [aucun fichier chargé ]"
+        End Select
+        LblExut.Text = "1"
+        If Exutoires.Count = 0 Then Affichage_Exutoire_vierge() Else Affichage_Exutoire_NON_vierge(1)
+        BtnExutMoins.Hide()
+        LblTronçon.Text = "1"
+        Affichage_Tronçon_Vierge(1)
+        Affichage_CarReseau()
+        Affichage_PdcCommun()
+        lblNbExut.Text = "Nombre total d'exutoire(s) renseigné(s): " & Exutoires.Count
+        lblnbTronçon.Text = "Nombre de tronçons renseignés: " & Reseau._Tuyau.Count
+    End Sub
+
+    Private Sub BtnEdit_Click(sender As Object, e As EventArgs) Handles BtnEdit.Click
+        Try
+            'Note de calcul avec quel éditeur?
+            Select Case Aff.Editeur
+                Case 1
+                    Dim ed As New Editeur.frmEdit
+                    ed.Affichage_frmEdit(Fichier_NotedeCalcul)
+                Case 2
+                    Dim p As New ProcessStartInfo("wordpad.exe")
+                    p.WindowStyle = ProcessWindowStyle.Normal
+                    p.Arguments = Fichier_NotedeCalcul
+                    Process.Start(p.Arguments)
+                Case 3
+                    Dim p As New ProcessStartInfo("word.exe")
+                    p.WindowStyle = ProcessWindowStyle.Normal
+                    p.Arguments = Fichier_NotedeCalcul
+                    Process.Start(p.Arguments)
+            End Select
+        Catch ex As Exception
+            MessageBox.Show("Impossible d'afficher la note de calcul" & Environment.NewLine & "Exception: " & ex.Message & ex.StackTrace, Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Empties the job, keeping the network type, and shows the blank form.
+    ''' </summary>
+    Private Sub BtnZero_Click(sender As Object, e As EventArgs) Handles BtnZero.Click
+        Tc1.SelectTab(0)
+        Dim Modele As Integer = Reseau.Modele_Calcul
+        Reseau = New Installation
+        Reseau.Modele_Calcul = Modele
+        Exutoires.Clear()
+        DgvExut.Rows.Clear()
+        Fichier_NotedeCalcul = String.Empty
+        frmReseau_EF_ECS_Load(sender, e)
     End Sub
 
 #End Region

@@ -463,10 +463,39 @@ Public Class Installation
         ' Each step reads what the previous one wrote. Heads need Tronçon_Aval, column numbering
         ' needs Tete_Colonne, and the collector walk treats i_colonne = 0 as "part of a
         ' collector".
+        Reinitialisation_Calcul()
         Definition_Tronçon_Aval()
         Tête_de_colonne()
         affectation_tronçon_colonne()
         affectation_tronçon_collecteur()
+    End Sub
+
+    ''' <summary>
+    ''' Efface ce qu'un calcul précédent a déduit ou cumulé sur les tronçons et les collecteurs,
+    ''' pour que chaque calcul reparte des seules données saisies
+    ''' </summary>
+    Private Sub Reinitialisation_Calcul()
+        For Each Tuyau As Tuyau In _Tuyau
+            Tuyau.Tronçon_Aval.Clear()
+            Tuyau.Tete_Colonne = False
+            Tuyau.i_colonne = 0
+            Tuyau.collecteur = 0
+            Tuyau.Appareils_Nbre = 0
+            Tuyau.Qbrut = 0
+            Tuyau.Yind = 0
+        Next
+        For Each Tuyau As Tuyau In _TuyauR
+            Tuyau.Tronçon_Amont.Clear()
+            Tuyau.Tete_Colonne = False
+            Tuyau.i_colonne = 0
+            Tuyau.collecteur = 0
+        Next
+        Collecteur_Ex.Clear()
+        Collecteur_Or.Clear()
+        Collecteur_Ex_R.Clear()
+        Collecteur_Or_R.Clear()
+        Pdc_Tot.Clear()
+        Pdc_Col.Clear()
     End Sub
 
     ''' <summary>
@@ -529,7 +558,7 @@ Public Class Installation
                 ' that has exactly one child. It stops at the first junction (more than one child)
                 ' or when the upstream id reaches 0. Pipes above a junction keep i_colonne = 0 and
                 ' are left to the collector pass.
-                Do
+                Do Until _i = 0
                     'nomme le tronçon amont
                     If Reseau._Tuyau(_i - 1).Tronçon_Aval.Count = 1 Then
                         'effectue  le raycolonne seulement dans le cas où le tronçon ne possède qu'un fils

@@ -27,6 +27,10 @@ Public Module Ui
             Next
         End If
         Environment.CurrentDirectory = dir
+        ' Etat global d'un programme qui démarre
+        EF_ECS.General.Reseau = New EF_ECS.Installation
+        EF_ECS.General.Aff = New EF_ECS.clsAffaire
+        EF_ECS.General.Exutoires.Clear()
         Messages.Clear()
         Answer = DialogResult.Yes
         If Closer Is Nothing Then
@@ -61,6 +65,14 @@ Public Module Ui
     Public Function Open(Of T As Form)(button As Button) As T
         Click(button)
         Return Application.OpenForms.OfType(Of T)().Last()
+    End Function
+
+    ''' <summary>Texte de la seule note de calcul écrite dans le dossier des notes</summary>
+    Public Function NoteText() As String
+        Using box As New RichTextBox()
+            box.LoadFile(Directory.GetFiles("Note_de_calcul", "*.rtf").Single(), RichTextBoxStreamType.RichText)
+            Return box.Text
+        End Using
     End Function
 
     Public Sub Click(button As Button)
