@@ -70,8 +70,8 @@ Partial Module code_calcul
                     End If
                 Next
 
-                'Aller chercher les éléments amonts une première fois
-                Do
+                'Aller chercher les éléments amonts une première fois (rien si la tête de colonne est le tronçon 1)
+                Do Until indice_Tuyau = 0
                     N_phase = N_phase + 1                         'Incrémentation du nombre de phase
                     ReDim Preserve Indice_tronçon(N_phase)        'Augmentation du nombre de "case" sans  perdre son contenu
                     Indice_tronçon(N_phase) = indice_Tuyau        'Stockage de l'indice de tronçon dans le tableau
@@ -79,7 +79,7 @@ Partial Module code_calcul
                     ' list index. Only the first upstream pipe is followed, and the walk ends on
                     ' reaching index 0, which is therefore never stored inside the loop.
                     indice_Tuyau = Res._Tuyau(indice_Tuyau).Tronçon_Amont(0) - 1 'Re-définition de l'indice de tronçon à l'aide de son prédécesseur.
-                Loop Until indice_Tuyau = 0
+                Loop
                 'On ajoute un "0" dans le tableau indice_Tuyau, il n'y aura pas de Tuyau ayant l'indice 0, indice_Tuyau commence à 1.
                 'Nous augmentons de taille de "case" supplémentaire puisqu'a 6 il n'y aura pas de Tuyau 6 mais 5 tronçons.
                 N_phase = N_phase + 1

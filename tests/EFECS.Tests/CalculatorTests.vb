@@ -109,10 +109,12 @@ Public Class CalculatorTests
         Dim dir = NewRunFolder()
         Dim m = Menu()
         Dim buttons As New List(Of Button)
+        Dim reseau = Open(Of EF_ECS.frmReseau_EF_ECS)(m.BtnDimEF)
+        reseau.Cb1App.SelectedIndex = 0 ' un exutoire valide pour pouvoir changer d'onglet
+        reseau.CbExutMat.SelectedIndex = 1
         Dim forms As New List(Of Form) From {
             Open(Of EF_ECS.frmConfig)(m.BtnConfig), Open(Of EF_ECS.frmDebitProbable)(m.BtnDebProba),
-            Open(Of EF_ECS.frmEcs_Boucle)(m.BtnBclEC), Open(Of EF_ECS.frmReseau_EF_ECS)(m.BtnDimEF),
-            Open(Of EF_ECS.frmEvacEU)(m.BtnEvacEU_EV)}
+            Open(Of EF_ECS.frmEcs_Boucle)(m.BtnBclEC), reseau, Open(Of EF_ECS.frmEvacEU)(m.BtnEvacEU_EV)}
         For Each f In forms
             buttons.AddRange(AllControls(f).OfType(Of Button).Where(Function(b) b.Name.StartsWith("BtnHlp")))
         Next

@@ -32,17 +32,108 @@ Public Class NetworkTests
         f.CbMatière.SelectedIndex = 0
         If exutoire IsNot Nothing Then
             f.RbtnInstal_Indiv_Plusieurs.Checked = True
+            f.DgvExut.Rows.Clear()
             f.DgvExut.Rows.Add(exutoire, nombre, "Tube en cuivre")
         End If
     End Sub
 
     <Fact>
-    Public Sub Cold_water_network_note()
+    Public Sub Cold_water_network_note_is_the_same_at_each_calculation_and_shown_by_Editer()
         Dim f = Network(Function(m) m.BtnDimEF)
-        Click(f.BtnCalcul)
-        Dim note = NoteText()
-        Console.WriteLine(note)
+        Dim note = CalculNote(f.BtnCalcul)
         Assert.Contains("eau froide", note)
+        Assert.Contains("- coefficient simultanéité = 3,50", note)
+        Assert.Contains("- débit brut total: 0,400 L/s.", note)
+        Assert.Contains("2S.O.161,203,5000,431,6918,020x1", note.Replace(vbTab, ""))
+        Assert.Contains("1 - 081,606,0000,481,9018,020x1", note.Replace(vbTab, ""))
+        Assert.EndsWith("-1,88NS", note.Replace(vbTab, "").TrimEnd())
+        Assert.Equal(note, CalculNote(f.BtnCalcul))
+        Click(f.BtnEdit)
+        Dim viewer = Application.OpenForms.OfType(Of EF_ECS.Editeur.frmEdit)().Single()
+        Assert.Contains("eau froide", viewer.RtbNote.Text)
+        viewer.Close()
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Hot_water_network_saved_cleared_and_loaded_gives_the_same_note()
+        Dim f = Network(Function(m) m.BtnDimEC)
+        Dim note = CalculNote(f.BtnCalcul)
+        Assert.Contains("eau chaude", note)
+        Click(f.BtnFichier) ' annulé: rien n'est effacé
+        Assert.Equal(2, EF_ECS.General.Reseau.Modele_Calcul)
+        Assert.Equal(2, EF_ECS.General.Exutoires.Count)
+        f.Tc1.SelectedIndex = 1
+        Click(f.BtnTrPlus) : Click(f.BtnTrPlus) : Click(f.BtnTrPlus) ' jusqu'au tronçon vierge après le dernier
+        FileAnswer = Path.Combine(Environment.CurrentDirectory, "data", "projet.txt")
+        Click(f.BtnSauvegarde)
+        Click(f.BtnZero)
+        Assert.Empty(EF_ECS.General.Exutoires)
+        Assert.Equal("Dimensionnement réseau eau chaude sanitaire : [aucun fichier chargé ]", f.Text)
+        Click(f.BtnFichier)
+        Assert.Equal("Dimensionnement réseau eau chaude sanitaire : projet.txt", f.Text)
+        Assert.Equal(note, CalculNote(f.BtnCalcul))
+        Assert.DoesNotContain(Messages, Function(m) m.Contains("Erreur"))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Stored_outlets_and_sections_keep_every_edited_value()
+        Dim f = Network(Function(m) m.BtnDimEF)
+        f.Tc1.SelectedIndex = 0
+        f.Cb1App.SelectedIndex = 13 ' poste d'eau
+        f.Tc1.SelectedIndex = 2
+        Assert.Equal(1, EF_ECS.General.Exutoires(0)._Poste_eau_nb)
+
+        f.RbtnCoefEcole.Checked = True
+        f.TxtCoefCorrectAutre.Text = "2"
+        f.Tc1.SelectedIndex = 1
+        Assert.Equal(2.0, EF_ECS.General.Reseau.Ycoef)
+
+        f.TxtPdcLocal.Text = "0,5"
+        Click(f.BtnTrPlus)
+        Assert.Equal(0.5, EF_ECS.General.Reseau._Tuyau(0).PdcLoc)
+        f.TxtPdcLocal.Text = "0,2"
+        Click(f.BtnTrMoins)
+        Assert.Equal(0.2, EF_ECS.General.Reseau._Tuyau(1).PdcLoc)
+        Assert.Equal({1}, EF_ECS.General.Reseau._Tuyau(1).Exut_Type)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Deleting_the_first_outlet_or_section_and_small_networks()
+        NewRunFolder()
+        Dim f = Open(Of EF_ECS.frmReseau_EF_ECS)(Menu().BtnDimEF)
+        f.Cb1App.SelectedIndex = 3
+        f.CbExutMat.SelectedIndex = 1
+        Click(f.BtnExutPlus)
+        Click(f.BtnSuppExutoire) ' l'exutoire 2, vierge
+        Click(f.BtnSuppExutoire) ' l'exutoire 1, le seul
+        Assert.Equal("1", f.LblExut.Text)
+        Assert.Empty(EF_ECS.General.Exutoires)
+        f.Cb1App.SelectedIndex = 3
+        Click(f.BtnExutPlus)
+        Assert.Equal("2", f.LblExut.Text)
+        Click(f.BtnSuppExutoire)
+
+        f.Tc1.SelectedIndex = 1
+        Section(f, "", "10", "0")
+        Click(f.BtnTrPlus)
+        Click(f.BtnSupprTronçon)
+        Click(f.BtnSupprTronçon)
+        Assert.Equal("1", f.LblTronçon.Text)
+        Assert.Empty(EF_ECS.General.Reseau._Tuyau)
+        Section(f, "", "10", "0")
+        Click(f.BtnTrPlus)
+        Assert.Equal("2", f.LblTronçon.Text)
+
+        ' Un seul tronçon, puis deux tronçons en série: aucune branche
+        Click(f.BtnSupprTronçon)
+        Assert.Contains("1 - 0", CalculNote(f.BtnCalcul).Replace(vbTab, ""))
+        Click(f.BtnTrPlus)
+        Section(f, "1", "5", "3", "Exutoire n°1", "1")
+        Assert.Contains("Exutoire de type n°1", CalculNote(f.BtnCalcul))
+        Assert.DoesNotContain(Messages, Function(m) m.Contains("Erreur"))
         f.Close()
     End Sub
 End Class

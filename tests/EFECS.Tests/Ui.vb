@@ -11,6 +11,9 @@ Public Module Ui
     Public ReadOnly Messages As New List(Of String)
     ''' <summary>Réponse donnée aux boîtes de message</summary>
     Public Answer As DialogResult = DialogResult.Yes
+    ''' <summary>Chemin saisi dans les boîtes d'ouverture et d'enregistrement de fichier (Nothing: Annuler)</summary>
+    Public FileAnswer As String
+    Private Const NonPublic = BindingFlags.Instance Or BindingFlags.NonPublic
     Private WithEvents Closer As System.Windows.Forms.Timer
 
     ''' <summary>Dossier d'exécution neuf avec Aide.zip et Images, comme à côté du programme</summary>
@@ -33,6 +36,7 @@ Public Module Ui
         EF_ECS.General.Exutoires.Clear()
         Messages.Clear()
         Answer = DialogResult.Yes
+        FileAnswer = Nothing
         If Closer Is Nothing Then
             Closer = New System.Windows.Forms.Timer With {.Interval = 50}
             Closer.Start()
@@ -42,7 +46,11 @@ Public Module Ui
 
     Private Sub Closer_Tick(sender As Object, e As EventArgs) Handles Closer.Tick
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If f.GetType().Name = "MessageBoxForm" Then
+            If f.GetType().Name = "DialogForm" Then ' boîte d'ouverture ou d'enregistrement: FileAnswer est saisi et validé
+                Dim dialog = f.GetType().GetField("owner", NonPublic).GetValue(f)
+                CType(GetType(FileDialog).GetField("fileNameComboBox", NonPublic).GetValue(dialog), ComboBox).Text = FileAnswer
+                GetType(FileDialog).GetMethod(If(FileAnswer Is Nothing, "OnClickCancelButton", "OnClickOpenSaveButton"), NonPublic).Invoke(dialog, {Nothing, EventArgs.Empty})
+            ElseIf f.GetType().Name = "MessageBoxForm" Then
                 Dim texts = f.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).
                     Where(Function(fi) fi.FieldType Is GetType(String)).Select(Function(fi) CStr(fi.GetValue(f)))
                 Messages.Add(String.Join(" | ", texts))
@@ -67,11 +75,15 @@ Public Module Ui
         Return Application.OpenForms.OfType(Of T)().Last()
     End Function
 
-    ''' <summary>Texte de la seule note de calcul écrite dans le dossier des notes</summary>
-    Public Function NoteText() As String
+    ''' <summary>Clic sur Calcul, puis texte de la note écrite, sans sa ligne de date</summary>
+    Public Function CalculNote(button As Button) As String
+        For Each old In Directory.GetFiles("Note_de_calcul", "*.rtf")
+            File.Delete(old)
+        Next
+        Click(button)
         Using box As New RichTextBox()
             box.LoadFile(Directory.GetFiles("Note_de_calcul", "*.rtf").Single(), RichTextBoxStreamType.RichText)
-            Return box.Text
+            Return String.Join(vbLf, box.Text.Split({vbLf}, StringSplitOptions.None).Where(Function(l) Not l.StartsWith("Note de calcul du")))
         End Using
     End Function
 
