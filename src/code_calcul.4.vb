@@ -70,7 +70,7 @@ Partial Module code_calcul
                     'remonter dans les conduites jusqu'à la 1ère connue
                     If .Item(k).Tete_Colonne Then
                         'le tronçon amont est connu
-                        kk = k - 1
+                        kk = k
                     Else
                         'le tronçon amont est inconnu
                         'cherche l'indice du tronçon de tête de colonne

@@ -47,6 +47,7 @@ Partial Public Class frmEcs_Boucle
                 ._Tuyau(Nb_Tronçon - 1).Isol_λ = Tuy.Isol_λ
                 ._Tuyau(Nb_Tronçon - 1).Isol_T = Tuy.Isol_T
                 ._Tuyau(Nb_Tronçon - 1).Pth = Tuy.Pth
+                ._Tuyau(Nb_Tronçon - 1).Pth_Val_Directe = Tuy.Pth_Val_Directe
 
             End If
 
@@ -104,6 +105,7 @@ Partial Public Class frmEcs_Boucle
                 ._Tuyau(Nb_Tronçon - 1).Isol_λ = Tuy.Isol_λ
                 ._Tuyau(Nb_Tronçon - 1).Isol_T = Tuy.Isol_T
                 ._Tuyau(Nb_Tronçon - 1).Pth = Tuy.Pth
+                ._Tuyau(Nb_Tronçon - 1).Pth_Val_Directe = Tuy.Pth_Val_Directe
 
                 Nb_Tronçon += 1
                 LblTronçon.Text = Nb_Tronçon.ToString
@@ -201,7 +203,7 @@ Partial Public Class frmEcs_Boucle
         'RESEAU
         'Calcul du Pth du tronçon
         If RbtnPthDirectRes.Checked = True Then
-            If gestionderreur(TxtPth) = True Then : Tuy.Pth = CDbl(TxtPth.Text)
+            If gestionderreur(TxtPth) = True Then : Tuy.Pth = CDbl(TxtPth.Text) : Tuy.Pth_Val_Directe = True
             Else : Verif = False
             End If
         ElseIf RbtnPthCalculRes.Checked = True Then
@@ -425,18 +427,21 @@ Partial Public Class frmEcs_Boucle
             Reseau._Tuyau.RemoveAt(Nb_Tronçon - 1)
 
             'MAJ du libellé du nombre de tronçon
-            LblTronçon.Text = (Nb_Tronçon - 1).ToString
+            LblTronçon.Text = Math.Max(Nb_Tronçon - 1, 1).ToString
             If Nb_Tronçon > 1 Then
                 Call Affichage_Tronçon_NON_Vierge((Nb_Tronçon - 1))
-            Else
+            ElseIf Reseau._Tuyau.Count > 0 Then
                 Call Affichage_Tronçon_NON_Vierge(1)
+            Else
+                Call Affichage_Tronçon_Vierge(1)
             End If
         Else
-            LblTronçon.Text = (Nb_Tronçon - 1).ToString
-            'MAJ du libellé du nombre de tronçon
-            If (Nb_Tronçon - 1) = 1 Then BtnTrMoins.Hide()
-            Call Affichage_Tronçon_NON_Vierge(Nb_Tronçon - 1)
+            LblTronçon.Text = Math.Max(Nb_Tronçon - 1, 1).ToString
+            If Nb_Tronçon > 1 Then Call Affichage_Tronçon_NON_Vierge(Nb_Tronçon - 1) Else Call Affichage_Tronçon_Vierge(1)
         End If
+        'MAJ du libellé du nombre de tronçon
+        If LblTronçon.Text = "1" Then BtnTrMoins.Hide()
+        lblNbTronçon.Text = "Nombre de tronçons: " & Reseau._Tuyau.Count
 
     End Sub
 
@@ -561,6 +566,7 @@ Partial Public Class frmEcs_Boucle
                 ._TuyauR(Nb_Tronçon - 1).Isol_λ = Tuy.Isol_λ
                 ._TuyauR(Nb_Tronçon - 1).Isol_T = Tuy.Isol_T
                 ._TuyauR(Nb_Tronçon - 1).Pth = Tuy.Pth
+                ._TuyauR(Nb_Tronçon - 1).Pth_Val_Directe = Tuy.Pth_Val_Directe
 
             End If
 

@@ -52,6 +52,7 @@ Partial Public Class frmEcs_Boucle
                 ._TuyauR(LiNum - 1).Isol_λ = Tuy.Isol_λ
                 ._TuyauR(LiNum - 1).Isol_T = Tuy.Isol_T
                 ._TuyauR(LiNum - 1).Pth = Tuy.Pth
+                ._TuyauR(LiNum - 1).Pth_Val_Directe = Tuy.Pth_Val_Directe
                 LiNum = LiNum + 1
                 LblTronçonR.Text = LiNum.ToString
                 ' After moving to the next number, a blank form is shown past the end of the
@@ -192,6 +193,7 @@ Partial Public Class frmEcs_Boucle
         If RbtnPthDirectResR.Checked = True Then
             If gestionderreur(TxtPthR) Then
                 Tuy.Pth = TxtPthR.Text
+                Tuy.Pth_Val_Directe = True
             Else
                 Verif = False
             End If
@@ -425,22 +427,24 @@ Partial Public Class frmEcs_Boucle
             'suppression du dernier tronçon "créé"
             General.Reseau._TuyauR.RemoveAt(LiNum - 1)
             'on retire un tronçon de la boucle
-            LblTronçonR.Text = (LiNum - 1).ToString
+            LblTronçonR.Text = Math.Max(LiNum - 1, 1).ToString
             'maj de l'affichage pour le tronçon de la ligne supprimé
             If LiNum > 1 Then
                 Affichage_TronçonBcl_NON_Vierge(LiNum - 1)
-            Else
+            ElseIf General.Reseau._TuyauR.Count > 0 Then
                 Affichage_TronçonBcl_NON_Vierge(1)
+            Else
+                Affichage_TronçonBcl_Vierge(1)
             End If
         Else
             'Le cas où il n'y a aucun tronçon dans la collection et où on a cliqué sur surpprimer.
-            LblTronçonR.Text = (LiNum - 1).ToString
-            ' The remove button is hidden once the form is back on section 1, which cannot be
-            ' removed this way.
-            If LiNum - 1 = 1 Then BtnBclMoins.Hide()
+            LblTronçonR.Text = Math.Max(LiNum - 1, 1).ToString
             'mise à jour de l'affichage pour le numéro 'LiNum"
-            Affichage_TronçonBcl_NON_Vierge(LiNum - 1)
+            If LiNum > 1 Then Affichage_TronçonBcl_NON_Vierge(LiNum - 1) Else Affichage_TronçonBcl_Vierge(1)
         End If
+        ' The previous button is hidden once the form is back on section 1.
+        If LblTronçonR.Text = "1" Then BtnBclMoins.Hide()
+        Lbl_NbTronçonBECS.Text = "Nombre de tronçons: " & CStr(General.Reseau._TuyauR.Count)
     End Sub
 
 #End Region
@@ -801,6 +805,8 @@ Partial Public Class frmEcs_Boucle
     ''' <param name="Verif">Drapeau de vérification de la présence de toutes les données requises</param>
     ''' <remarks>cette fonction de teste de la cohérence n'est pas terminée</remarks>
     Private Sub Verification_Coherence_Geometrique(ByRef Verif As Boolean)
+        ' Les têtes de colonne sont déduites de la géométrie saisie
+        General.Reseau.Initialisation_Distribution()
         '-----------------------------------
         '1-  Nombre de tronçon de tête de colonnes
         '------------------------------------
@@ -886,8 +892,8 @@ Partial Public Class frmEcs_Boucle
             'lecture de la taille de la chaine
             L1 = Len(toto)
             L2 = L1
-            'recherche de la position du dernier \ dans la chaine
-            L3 = InStrRev(toto, "\", -1, CompareMethod.Binary)
+            'recherche de la position du dernier \ (ou /, sous Mono) dans la chaine
+            L3 = Math.Max(InStrRev(toto, "\", -1, CompareMethod.Binary), InStrRev(toto, "/", -1, CompareMethod.Binary))
             'calcul de la longueur de la chaine restant à lire sans le \
             L1 = L1 - L3
             tutu = toto

@@ -78,6 +78,9 @@ Partial Public Class frmEcs_Boucle
         Dim no_tronçon As Integer
         Dim Tr As New Tuyau
 
+        ' The blank section shown after the last stored one is not a section.
+        If CInt(LblTronçon.Text) > General.Reseau._Tuyau.Count And General.Reseau._Tuyau.Count > 0 And TxtL.Text = String.Empty Then Exit Sub
+
         Lecture_Reseau_Distrib(Tr, Verif)
         If Verif = False Then
             Exit Sub
@@ -108,6 +111,7 @@ Partial Public Class frmEcs_Boucle
                 ._Tuyau.Item(no_tronçon - 1).Isol_λ = Tr.Isol_λ
                 ._Tuyau.Item(no_tronçon - 1).Isol_T = Tr.Isol_T
                 ._Tuyau.Item(no_tronçon - 1).Pth = Tr.Pth
+                ._Tuyau.Item(no_tronçon - 1).Pth_Val_Directe = Tr.Pth_Val_Directe
 
             End If
 
@@ -120,6 +124,8 @@ Partial Public Class frmEcs_Boucle
     Private Sub Lecture_Onglet_Reseau_Boucle_ECS(ByRef Verif As Boolean)
         Dim no_tronçon As Integer
         Dim Tr As New Tuyau
+
+        If CInt(LblTronçonR.Text) > General.Reseau._TuyauR.Count And General.Reseau._TuyauR.Count > 0 And TxtLR.Text = String.Empty Then Exit Sub
 
         Lecture_Reseau_Collecteur_Boucle(Tr, Verif)
         If Verif = False Then
@@ -146,6 +152,7 @@ Partial Public Class frmEcs_Boucle
                 ._TuyauR.Item(no_tronçon - 1).Isol_λ = Tr.Isol_λ
                 ._TuyauR.Item(no_tronçon - 1).Isol_T = Tr.Isol_T
                 ._TuyauR.Item(no_tronçon - 1).Pth = Tr.Pth
+                ._TuyauR.Item(no_tronçon - 1).Pth_Val_Directe = Tr.Pth_Val_Directe
 
             End If
 
@@ -156,12 +163,26 @@ Partial Public Class frmEcs_Boucle
     ''' Opens with section 1 blank on both the distribution and loop tabs, then fills the
     ''' common-loss and design-criteria tabs.
     ''' </summary>
-    Private Sub frmEcs_Boucle_Load(sender As Object, e As EventArgs)
+    Private Sub frmEcs_Boucle_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Text = "Dimensionnement boucle réseau eau chaude sanitaire : [aucun fichier chargé ]"
         Affichage_Tronçon_Vierge(1)
         Affichage_TronçonBcl_Vierge(1)
         Affichage_PdcCommun()
         Affichage_Crit_Dim()
+    End Sub
+
+    ''' <summary>
+    ''' Empties the job, keeping the network type, and shows the blank form.
+    ''' </summary>
+    Private Sub BtnZero_Click(sender As Object, e As EventArgs) Handles BtnZero.Click
+        Tc1.SelectTab(0)
+        Dim Modele As Integer = Reseau.Modele_Calcul
+        Reseau = New Installation
+        Reseau.Modele_Calcul = Modele
+        Fichier_NotedeCalcul = String.Empty
+        LblTronçon.Text = "1"
+        LblTronçonR.Text = "1"
+        frmEcs_Boucle_Load(sender, e)
     End Sub
 
     Private Sub frmEcs_Boucle_FormClosing(sender As Object, e As FormClosingEventArgs)

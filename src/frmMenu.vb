@@ -158,6 +158,8 @@ Public Class frmMenu
     Private Sub BtnBclEC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnBclEC.Click
         Dim A As New frmEcs_Boucle()
         Affichage = 1
+        ' The loop carries hot water, as in BtnDimEC_Click.
+        Reseau.Modele_Calcul = 2
         A.Show()
         A = Nothing
     End Sub
