@@ -133,7 +133,7 @@ Partial Module code_calcul
                     ' Exut_Type holds 1-based positions in General.Exutoires, and Exut_nbType
                     ' holds the matching count at the same index. Appliances and flow scale with
                     ' the count, but Yind is added once per outlet type. All three are added onto
-                    ' the values already stored on the pipe.
+                    ' the pipe's totals, which Initialisation_Distribution resets before each run.
                     If tr.Exut_Type(j - 1) = General.Exutoires.IndexOf(el) + 1 Then
                         Øcalculé = el.Ø_int
 

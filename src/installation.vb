@@ -512,7 +512,7 @@ Public Class Installation
                 If Tuyau Is Autre_Tuyau Then
                 Else
                     ' Only the first upstream entry counts, so each pipe has one parent. Children
-                    ' are appended and never cleared here. Id = IndexOf + 1; for example, the pipe
+                    ' are appended to lists that Reinitialisation_Calcul has emptied. Id = IndexOf + 1; for example, the pipe
                     ' at position 4 is id 5.
                     If Reseau._Tuyau.IndexOf(Tuyau) + 1 = Autre_Tuyau.Tronçon_Amont(0) Then Tuyau.Tronçon_Aval.Add(Reseau._Tuyau.IndexOf(Autre_Tuyau) + 1)
                 End If

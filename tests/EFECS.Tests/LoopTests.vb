@@ -1,19 +1,24 @@
 Public Class LoopTests
-    ''' <summary>La boucle de l'exemple: 3 tronçons aller, 2 tronçons retour, pertes communes</summary>
-    Private Function Loop_() As EF_ECS.frmEcs_Boucle
+    ''' <summary>La boucle de l'exemple: 3 tronçons aller, 2 tronçons retour, pertes communes;
+    ''' avec deux colonnes, le tronçon 3 part du 1 et le retour 3 le suit</summary>
+    Private Function Loop_(Optional twoColumns As Boolean = False) As EF_ECS.frmEcs_Boucle
         NewRunFolder()
         Dim f = Open(Of EF_ECS.frmEcs_Boucle)(Menu().BtnBclEC)
         Supply(f, "", "10", "0,1", "10")
         Click(f.BtnTrPlus)
         Supply(f, "1", "10", "0", "8")
         Click(f.BtnTrPlus)
-        Supply(f, "2", "5", "0", "6")
+        Supply(f, If(twoColumns, "1", "2"), "5", "0", "6")
         Click(f.BtnTrPlus)
         f.Tc1.SelectedIndex = 1
         Back(f, "", "", "10", "5")
         Click(f.BtnBclPlus)
-        Back(f, "1", "3", "15", "5")
+        Back(f, "1", If(twoColumns, "2", "3"), "15", "5")
         Click(f.BtnBclPlus)
+        If twoColumns Then
+            Back(f, "1", "3", "10", "5")
+            Click(f.BtnBclPlus)
+        End If
         f.Tc1.SelectedIndex = 2
         f.TxtPdcVanne.Text = "0,5" : f.TxtPrepECS.Text = "1" : f.TxtClap.Text = "0,5"
         f.TxtDtECS.Text = "1" : f.TxtHMVC.Text = "0,3" : f.TxtHMVrd.Text = "0,7"
@@ -61,25 +66,7 @@ Public Class LoopTests
     End Sub
     <Fact>
     Public Sub Second_column_heat_loss_is_counted_on_its_own_sections()
-        NewRunFolder()
-        Dim f = Open(Of EF_ECS.frmEcs_Boucle)(Menu().BtnBclEC)
-        Supply(f, "", "10", "0,1", "10")
-        Click(f.BtnTrPlus)
-        Supply(f, "1", "10", "0", "8")
-        Click(f.BtnTrPlus)
-        Supply(f, "1", "5", "0", "6")
-        Click(f.BtnTrPlus)
-        f.Tc1.SelectedIndex = 1
-        Back(f, "", "", "10", "5")
-        Click(f.BtnBclPlus)
-        Back(f, "1", "2", "15", "5")
-        Click(f.BtnBclPlus)
-        Back(f, "1", "3", "10", "5")
-        Click(f.BtnBclPlus)
-        f.Tc1.SelectedIndex = 2
-        f.TxtPdcVanne.Text = "0,5" : f.TxtPrepECS.Text = "1" : f.TxtClap.Text = "0,5"
-        f.TxtDtECS.Text = "1" : f.TxtHMVC.Text = "0,3" : f.TxtHMVrd.Text = "0,7"
-        f.Tc1.SelectedIndex = 3
+        Dim f = Loop_(twoColumns:=True)
         Dim note = CalculNote(f.BtnCalcul).Replace(vbTab, "")
         Assert.Contains("A/R colonne 12 - 2155,0", note)
         Assert.Contains("A/R colonne 23 - 380,0", note)
