@@ -746,8 +746,8 @@ Partial Public Class frmReseau_EF_ECS
     End Sub
 
     ''' <summary>
-    ''' Splits a path at the last backslash (or slash, as Mono returns). For "C:\p\a.txt", toto becomes "a.txt" and Racine
-    ''' becomes "C:\p\". Without a backslash, toto is unchanged and Racine is empty.
+    ''' Splits a path at the last backslash, or slash as Mono returns. For "C:\p\a.txt", toto becomes
+    ''' "a.txt" and Racine becomes "C:\p\". Without a separator, toto is unchanged and Racine is empty.
     ''' </summary>
     Private Sub Lecture_chaine(ByRef toto As String, ByRef Racine As String)
         Try
