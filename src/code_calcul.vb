@@ -163,6 +163,7 @@ Partial Module code_calcul
 
                 Case Is <= 5
                     tr.Qprob = tr.Qbrut
+                    Y_p = 1
 
                     If tr.Appareils_Nbre > 1 Then
                         tr.Øint = Diam_Exutoire(tr.Yind)
@@ -348,6 +349,7 @@ Partial Module code_calcul
 
                         Case Is <= 5
                             troncon.Qprob = troncon.Qbrut
+                            Y_p = 1
                             troncon.Øint = Diam_Exutoire(troncon.Yind)
                             If troncon.Appareils_Nbre > 1 Then
                                 troncon.Øint = Diam_Exutoire(troncon.Yind)
@@ -465,6 +467,11 @@ Partial Module code_calcul
             icamont = i - 1
             Dim troncon As Tuyau = General.Reseau._Tuyau(icamont)
 
+            ' The collector's totals are its own outlets and its downstream pipes: in a network with no
+            ' branch, pipe 1 also ends the riser, whose pass has already filled them.
+            troncon.Appareils_Nbre = 0
+            troncon.Qbrut = 0
+            troncon.Yind = 0
 
             'calcul du nb réel d'appareils + du Q bruts du collecteur
             For j = 1 To General.Reseau._Tuyau(icamont).Exut_nbType.Count
@@ -503,6 +510,7 @@ Partial Module code_calcul
 
                 Case Is <= 5
                     troncon.Qprob = troncon.Qbrut
+                    Y_p = 1
                     troncon.Øint = Diam_Exutoire(troncon.Yind)
                     If troncon.Appareils_Nbre > 1 Then
                         troncon.Øint = Diam_Exutoire(troncon.Yind)
@@ -649,6 +657,7 @@ Partial Module code_calcul
 
                         Case Is <= 5
                             tron.Qprob = tron.Qbrut
+                            Y_p = 1
                             tron.Øint = Diam_Exutoire(tron.Yind)
                             If tron.Appareils_Nbre > 1 Then
                                 tron.Øint = Diam_Exutoire(tron.Yind)

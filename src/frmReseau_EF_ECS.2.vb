@@ -8,8 +8,10 @@ Partial Public Class frmReseau_EF_ECS
     Dim Exut As New Exutoire()
     Dim Lecture_OK As Boolean = True
 
+    ' The blank outlet after the last stored one is not read: the button just shows the previous one.
+    Dim Vierge As Boolean = CInt(LblExut.Text) > General.Exutoires.Count And Cb1App.SelectedIndex = -1
     ' If the form cannot be read, nothing is stored and the form stays on the same outlet.
-    Lecture_Exutoire(Exut, Lecture_OK)
+    If Not Vierge Then Lecture_Exutoire(Exut, Lecture_OK)
     If Not Lecture_OK Then Exit Sub
 
     num_exutoire = CInt(LblExut.Text)
@@ -17,7 +19,7 @@ Partial Public Class frmReseau_EF_ECS
     ' means this outlet is new. It is appended, so it lands at index Count, which matches its
     ' number only when the label is at most Count + 1.
     If General.Exutoires.Count < num_exutoire Then
-      General.Exutoires.Add(Exut)
+      If Not Vierge Then General.Exutoires.Add(Exut)
     Else
       ' Only these counts are copied onto the stored outlet. Its other members keep their values,
       ' and other references to it still see the update.

@@ -37,10 +37,11 @@ Partial Public Class frmReseau_EF_ECS
     End Sub
 
     ''' <summary>
-    ''' Hiding keeps the row's selection. A later "+" shows it again with that selection but resets
-    ''' the count to 1.
+    ''' The row's selection is cleared before it is hidden, so the removed fixture no longer counts
+    ''' (Lecture_Exutoire sums any row with a selection). A later "+" shows it again with a count of 1.
     ''' </summary>
     Private Sub Btn2Moins_Click(sender As Object, e As EventArgs) Handles Btn2Moins.Click
+        Cb2App.SelectedIndex = -1
         Btn2Moins.Hide()
         Btn2Plus.Hide()
         Lbl2.Hide()
@@ -66,6 +67,7 @@ Partial Public Class frmReseau_EF_ECS
     End Sub
 
     Private Sub Btn3Moins_Click(sender As Object, e As EventArgs) Handles Btn3Moins.Click
+        Cb3App.SelectedIndex = -1
         Btn3Moins.Hide()
         Btn3Plus.Hide()
         lbl3.Hide()
@@ -91,6 +93,7 @@ Partial Public Class frmReseau_EF_ECS
     End Sub
 
     Private Sub Btn4Moins_Click(sender As Object, e As EventArgs) Handles Btn4Moins.Click
+        Cb4App.SelectedIndex = -1
         Btn4Moins.Hide()
         Btn4Plus.Hide()
         Lbl4.Hide()
@@ -116,6 +119,7 @@ Partial Public Class frmReseau_EF_ECS
     End Sub
 
     Private Sub Btn5Moins_Click(sender As Object, e As EventArgs) Handles Btn5Moins.Click
+        Cb5App.SelectedIndex = -1
         Btn5Moins.Hide()
         Btn5Plus.Hide()
         Lbl5.Hide()
@@ -142,6 +146,7 @@ Partial Public Class frmReseau_EF_ECS
     End Sub
 
     Private Sub Btn6Moins_Click(sender As Object, e As EventArgs) Handles Btn6Moins.Click
+        Cb6App.SelectedIndex = -1
         Btn6Moins.Hide()
         Btn6Plus.Hide()
         Lbl6.Hide()
@@ -167,6 +172,7 @@ Partial Public Class frmReseau_EF_ECS
     End Sub
 
     Private Sub Btn7Moins_Click(sender As Object, e As EventArgs) Handles Btn7Moins.Click
+        Cb7App.SelectedIndex = -1
         Btn7Moins.Hide()
         Btn7Plus.Hide()
         Lbl7.Hide()
@@ -194,6 +200,7 @@ Partial Public Class frmReseau_EF_ECS
     End Sub
 
     Private Sub Btn8Moins_Click(sender As Object, e As EventArgs) Handles Btn8Moins.Click
+        Cb8App.SelectedIndex = -1
         Btn8Moins.Hide()
         Lbl8.Hide()
         lblnb8.Hide()
@@ -401,7 +408,10 @@ Partial Public Class frmReseau_EF_ECS
 
         Dim Tronçon As New Tuyau()
         Dim verif As Boolean = True
-        Lecture_Reseau_Geom(Tronçon, verif)
+        ' The blank section after the last stored one is not read: the button just shows the
+        ' previous one.
+        Dim Vierge As Boolean = CInt(LblTronçon.Text) > Reseau._Tuyau.Count And TxtL.Text = String.Empty
+        If Not Vierge Then Lecture_Reseau_Geom(Tronçon, verif)
         If verif = False Then Exit Sub
 
         'Si verif = True alors Suite..
@@ -412,7 +422,7 @@ Partial Public Class frmReseau_EF_ECS
             ' A number beyond the stored count means this section was never saved, so it is
             ' appended.
             If ._Tuyau.Count < num_Tc Then 'Affichage pour un tronçon qui a pas encore été considéré et donc enregistré (_Tuyau)
-                ._Tuyau.Add(Tronçon)
+                If Not Vierge Then ._Tuyau.Add(Tronçon)
             Else
                 'Enregistrement d'un tronçon qui a été modifié
                 ._Tuyau(num_Tc - 1).Hp = Tronçon.Hp

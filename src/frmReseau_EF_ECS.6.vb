@@ -711,6 +711,8 @@ Partial Public Class frmReseau_EF_ECS
                 .ReadOnlyChecked = False
                 If .ShowDialog = Windows.Forms.DialogResult.OK Then
                     If Not .FileName = "" Then
+                        ' The tab is left before the reset, so what it reads goes to the job being replaced.
+                        Tc1.SelectTab(0)
                         Reseau = New Installation
                         Aff = New clsAffaire
                         Exutoires.Clear()
@@ -733,8 +735,13 @@ Partial Public Class frmReseau_EF_ECS
                                     Me.Text = "Dimensionnement réseau eau chaude sanitaire : " & tt
                             End Select
 
-                            Tc1.SelectTab(0)
+                            LblExut.Text = "1"
                             Affichage_Exutoire_NON_vierge(1)
+                            BtnExutMoins.Hide()
+                            lblNbExut.Text = "Nombre total d'exutoire(s) renseigné(s): " & Exutoires.Count
+                            LblTronçon.Text = "1"
+                            DgvExut.Rows.Clear()
+                            Affichage_Tronçon_NON_Vierge(1)
                         End If
                     End If
                 End If

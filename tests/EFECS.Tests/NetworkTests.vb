@@ -67,6 +67,19 @@ Public Class NetworkTests
         Click(f.BtnTrPlus) : Click(f.BtnTrPlus) : Click(f.BtnTrPlus) ' jusqu'au tronçon vierge après le dernier
         FileAnswer = Path.Combine(Environment.CurrentDirectory, "data", "projet.txt")
         Click(f.BtnSauvegarde)
+        ' Retour depuis le tronçon puis l'exutoire vierges, sans lecture; Fichier fait de l'exutoire 2 et du tronçon 2
+        Click(f.BtnTrMoins) : Assert.Equal("3", f.LblTronçon.Text)
+        Click(f.BtnTrMoins)
+        f.Tc1.SelectedIndex = 0
+        Click(f.BtnExutPlus) : Click(f.BtnExutPlus) : Click(f.BtnExutMoins)
+        Assert.Equal("2", f.LblExut.Text)
+        Assert.Equal(3, EF_ECS.General.Reseau._Tuyau.Count)
+        Assert.Equal(2, EF_ECS.General.Exutoires.Count)
+        Assert.DoesNotContain(Messages, Function(m) m.Contains("Aucun"))
+        Click(f.BtnFichier)
+        Assert.Equal({"1", "1", "10,00"}, {f.LblExut.Text, f.LblTronçon.Text, f.TxtL.Text})
+        Assert.False(f.BtnExutMoins.Visible)
+        Assert.Equal(note, CalculNote(f.BtnCalcul))
         Click(f.BtnZero)
         Assert.Empty(EF_ECS.General.Exutoires)
         Assert.Equal("Dimensionnement réseau eau chaude sanitaire : [aucun fichier chargé ]", f.Text)
@@ -134,6 +147,36 @@ Public Class NetworkTests
         Section(f, "1", "5", "3", "Exutoire n°1", "1")
         Assert.Contains("Exutoire de type n°1", CalculNote(f.BtnCalcul))
         Assert.DoesNotContain(Messages, Function(m) m.Contains("Erreur"))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Section_1_of_a_network_with_no_branch_counts_each_fixture_once_and_a_removed_row_none()
+        NewRunFolder()
+        Dim f = Open(Of EF_ECS.frmReseau_EF_ECS)(Menu().BtnDimEF)
+        f.Cb1App.SelectedIndex = 3 ' évier
+        Click(f.Btn1Plus)
+        f.Cb2App.SelectedIndex = 0 ' baignoire, retirée par "−"
+        Click(f.Btn2Moins)
+        f.CbExutMat.SelectedIndex = 1
+        f.Tc1.SelectedIndex = 1
+        Section(f, "", "10", "0")
+        Click(f.BtnTrPlus)
+        Section(f, "1", "5", "3", "Exutoire n°1", "2")
+        Dim note = CalculNote(f.BtnCalcul)
+        Assert.DoesNotContain("baignoire", note)
+        note = note.Replace(vbTab, "")
+        ' Petits tronçons: Q prob = Q brut, Y = 1
+        Assert.Contains("2S.O.120,401,000NANA", note)
+        Assert.Contains("12020,401,0000,40", note)
+        Assert.Contains("1 - 020,401,0000,40", note)
+        Assert.Contains("10,40014x1", note)
+        Click(f.BtnTrPlus)
+        Section(f, "2", "4", "3", "Exutoire n°1", "1")
+        note = CalculNote(f.BtnCalcul).Replace(vbTab, "")
+        Assert.Contains("12030,601,0000,60", note)
+        Assert.Contains("1 - 030,601,0000,60", note)
+        Assert.Contains("10,60018x1", note)
         f.Close()
     End Sub
 End Class
