@@ -115,7 +115,7 @@ Partial Module code_calcul
             RT.NewLine()
             RT.WriteString(" - Hauteur d'eau maximale normale dans le collecteur = 7/10 du diamètre")
             RT.NewLine()
-            RT.WriteString(" - Prise en compte de l'évacuation des euax pluviales: débit supplémantaire = " + DebEP.ToString("##0.0"))
+            RT.WriteString(" - Prise en compte de l'évacuation des euax pluviales: débit supplémantaire = " + (DebEP * 1000).ToString("##0.00") + " L/s")
             RT.NewLine()
         End If
 

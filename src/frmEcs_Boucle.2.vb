@@ -17,8 +17,11 @@ Partial Public Class frmEcs_Boucle
         Dim Nb_Tronçon As Integer
         Dim Tuy As New Tuyau
         Dim Ok As Boolean = True
+        ' The blank section after the last stored one is not read: the button just shows the
+        ' previous one.
+        Dim Vierge As Boolean = CInt(LblTronçon.Text) > Reseau._Tuyau.Count And TxtL.Text = String.Empty
 
-        Call Lecture_Reseau_Distrib(Tuy, Ok)
+        If Not Vierge Then Call Lecture_Reseau_Distrib(Tuy, Ok)
         If Ok = False Then Exit Sub
 
         Nb_Tronçon = CInt(LblTronçon.Text)
@@ -26,7 +29,7 @@ Partial Public Class frmEcs_Boucle
             ' A count below the displayed number means the screen holds the new section just past
             ' the end of the list, so it is appended instead of overwritten.
             If ._Tuyau.Count < Nb_Tronçon Then
-                ._Tuyau.Add(Tuy)
+                If Not Vierge Then ._Tuyau.Add(Tuy)
             Else
                 ' Fields are copied into the stored Tuyau rather than replacing it, so any member
                 ' not listed here keeps its stored value.
@@ -356,12 +359,6 @@ Partial Public Class frmEcs_Boucle
     Private Sub BtnAppelFichierECS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAppelFichierECS.Click
         Dim Verif As Boolean = True
 
-        'Réinitialisation des variables 
-        Reseau = New Installation
-        Aff = New clsAffaire
-        Exutoires.Clear()
-
-        Call Variables_generales()
         Try
             With OpenFileDialog1
                 .InitialDirectory = Aff.msgData
@@ -389,6 +386,12 @@ Partial Public Class frmEcs_Boucle
                 If .ShowDialog() = DialogResult.OK Then
                     ' afficher le nom du fichier la ou l'on veut
                     If .FileName <> "" Then
+                        'Réinitialisation des variables, une fois le fichier choisi
+                        Tc1.SelectTab(0)
+                        Reseau = New Installation
+                        Aff = New clsAffaire
+                        Exutoires.Clear()
+                        Call Variables_generales()
                         Dim NomSortie As String
                         Aff.FileName = OpenFileDialog1.FileName
                         NomSortie = Aff.FileName
@@ -400,7 +403,7 @@ Partial Public Class frmEcs_Boucle
                         ' error.
                         If Verif Then
                             LblFichierECS.Text = "Réseau eau chaude sanitaire : " & NomSortie
-                            Tc1.SelectTab(0)
+                            LblTronçon.Text = "1"
 
                             Call Affichage_Tronçon_NON_Vierge(1)
                         End If
@@ -539,14 +542,15 @@ Partial Public Class frmEcs_Boucle
         Dim Nb_Tronçon As Integer
         Dim Tuy As New Tuyau
         Dim Ok As Boolean = True
+        Dim Vierge As Boolean = CInt(LblTronçonR.Text) > Reseau._TuyauR.Count And TxtLR.Text = String.Empty
 
-        Call Lecture_Reseau_Collecteur_Boucle(Tuy, Ok)
+        If Not Vierge Then Call Lecture_Reseau_Collecteur_Boucle(Tuy, Ok)
         If Ok = False Then Exit Sub
 
         Nb_Tronçon = CInt(LblTronçonR.Text)
         With Reseau
             If ._TuyauR.Count < Nb_Tronçon Then
-                ._TuyauR.Add(Tuy)
+                If Not Vierge Then ._TuyauR.Add(Tuy)
             Else
                 ._TuyauR(Nb_Tronçon - 1).L = Tuy.L
                 ._TuyauR(Nb_Tronçon - 1).PdcLoc = Tuy.PdcLoc

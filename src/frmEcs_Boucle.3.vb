@@ -716,6 +716,7 @@ Partial Public Class frmEcs_Boucle
         If e.Text = "" Then
             EP1.SetError(e, "le champ n'a pas été renseigné!!")
             gestionderreur = False
+            Exit Function
         End If
         Dim Valeur As Double
         Try
@@ -830,12 +831,7 @@ Partial Public Class frmEcs_Boucle
     Private Sub BtnFichier_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnFichier.Click
         Dim Verif As Boolean = True
 
-        ' The project state is reset before the dialog opens. Cancelling the dialog or failing to
-        ' read the file therefore leaves an empty project, not the previous one.
-        General.Reseau = New Installation
-        General.Aff = New clsAffaire
-        General.Exutoires.Clear()
-        General.Variables_generales()
+        ' The project state is reset once a file is chosen, so cancelling the dialog keeps it.
         Try
             With OpenFileDialog1
                 .InitialDirectory = General.Aff.msgData
@@ -854,6 +850,11 @@ Partial Public Class frmEcs_Boucle
                 .ReadOnlyChecked = False
                 If .ShowDialog() = Windows.Forms.DialogResult.OK Then
                     If .FileName <> "" Then
+                        Tc1.SelectTab(0)
+                        General.Reseau = New Installation
+                        General.Aff = New clsAffaire
+                        General.Exutoires.Clear()
+                        General.Variables_generales()
                         General.Aff.FileName = OpenFileDialog1.FileName
                         Dim ChaineFichier As String = General.Aff.FileName
                         Dim Racine As String = String.Empty
@@ -865,7 +866,7 @@ Partial Public Class frmEcs_Boucle
                         General.DeSerializeData(2, Racine, Verif)
                         If Verif = True Then
                             Text = "Dimensionnement réseau boucle eau chaude sanitaire : " & ChaineFichier
-                            Tc1.SelectTab(0)
+                            LblTronçon.Text = "1"
                             Affichage_Tronçon_NON_Vierge(1)
                         End If
                     End If

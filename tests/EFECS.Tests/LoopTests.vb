@@ -52,6 +52,30 @@ Public Class LoopTests
 
         FileAnswer = Path.Combine(Environment.CurrentDirectory, "data", "boucle.txt")
         Click(f.BtnSauvegarde) ' sur les tronçons vierges qui suivent les derniers
+        Dim saved = FileAnswer
+        FileAnswer = Nothing
+        Click(f.BtnFichier) ' annulé: rien n'est effacé
+        Assert.Equal({3, 2}, {EF_ECS.General.Reseau._Tuyau.Count, EF_ECS.General.Reseau._TuyauR.Count})
+        ' Case vide: le premier message reste
+        f.Tc1.SelectedIndex = 2
+        f.TxtDtECS.Text = ""
+        Click(f.BtnCalcul)
+        Assert.Equal("le champ n'a pas été renseigné!!", f.EP1.GetError(f.TxtDtECS))
+        f.TxtDtECS.Text = "1"
+        Messages.Clear()
+        ' Retour depuis les tronçons vierges, sans lecture; Fichier fait du tronçon aller 2
+        f.Tc1.SelectedIndex = 1
+        Click(f.BtnBclPlus) : Click(f.BtnBclPlus) : Click(f.BtnBclMoins)
+        Assert.Equal("2", f.LblTronçonR.Text)
+        f.Tc1.SelectedIndex = 0
+        Click(f.BtnTrPlus) : Click(f.BtnTrPlus) : Click(f.BtnTrPlus) : Click(f.BtnTrMoins)
+        Assert.Equal("3", f.LblTronçon.Text)
+        Click(f.BtnTrMoins)
+        Assert.DoesNotContain(Messages, Function(m) m.Contains("Aucun"))
+        FileAnswer = saved
+        Click(f.BtnFichier)
+        Assert.Equal("1", f.LblTronçon.Text)
+        Assert.Equal(note, CalculNote(f.BtnCalcul))
         Click(f.BtnZero)
         Assert.Empty(EF_ECS.General.Reseau._Tuyau)
         Click(f.BtnFichier)

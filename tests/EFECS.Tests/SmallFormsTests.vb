@@ -31,6 +31,14 @@ Public Class SmallFormsTests
         Dim viewer = Application.OpenForms.OfType(Of EF_ECS.Editeur.frmEdit)().Single()
         Assert.Contains("Débit probable: 3,01 L/s", viewer.RtbNote.Text)
         viewer.Close()
+        ' Unitaire: le débit d'eaux pluviales s'ajoute, en L/s dans la note
+        f.RbtnUnitaire.Checked = True
+        f.TxtDebitEP.Text = "5"
+        Click(f.BtnEdit)
+        viewer = Application.OpenForms.OfType(Of EF_ECS.Editeur.frmEdit)().Single()
+        viewer.Close()
+        Assert.Contains("débit supplémantaire = 5,00 L/s", viewer.RtbNote.Text)
+        Assert.Contains("Débit à évacuer = 8,01 L/s", viewer.RtbNote.Text)
         Assert.Empty(Messages)
 
         ' Un seul appareil: message du calcul, aucun résultat
