@@ -193,8 +193,8 @@ Partial Module code_calcul
                 ' (20/3 + 34/3) = 18 mm, returned as 0.018 m.
                 Return ((tot * 2 / 3 + 34.0 / 3.0)) / 1000
             Case Is <= 14
-                ' This gives 19.5 mm just above 13, rising to 20 mm at 14.
-                Return (19.5 + 0.5 * (tot - 13)) / 1000
+                ' This gives 20 mm just above 13, rising to 21 mm at 14.
+                Return (20 + (tot - 13)) / 1000
             Case Else
                 ' Above 14 the outlet diameter is held at 21 mm.
                 Return 21 / 1000

@@ -904,8 +904,8 @@ Public Class frmDebitProbable
     ''' <summary>
     ''' Minimum inner diameter, in metres, for a usage total Y. Up to 2.5 gives 12 mm, up to 3.5
     ''' gives 13 mm and up to 4.5 gives 14 mm. Up to 13 it follows the line (2Y + 34)/3 mm, e.g. Y =
-    ''' 13 gives 20 mm. Up to 14 it is 19.5 mm plus 0.5 mm per unit above 13, and above 14 it is 21
-    ''' mm. Callers only pass Y ≤ 15.
+    ''' 13 gives 20 mm. Up to 14 it is 20 mm plus 1 mm per unit above 13, and above 14 it is 21 mm.
+    ''' Callers only pass Y ≤ 15.
     ''' </summary>
     Private Function Diam_Exutoire(ByVal tot As Double) As Double
         Dim tot1 As Double = tot
@@ -919,7 +919,7 @@ Public Class frmDebitProbable
             Case Is <= 13
                 Return (tot * 2 / 3 + 34 / 3) / 1000
             Case Is <= 14
-                Return (0.0195 + 0.0005 * (tot - 13))
+                Return (0.02 + 0.001 * (tot - 13))
             Case Else
                 Return 0.021
         End Select
