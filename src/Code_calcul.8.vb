@@ -494,7 +494,7 @@ Partial Module code_calcul
                         i = 0
                         Exit Do
                     End If
-                    If Dex_PER(i) < Diam Then Exit Do
+                    If T_PER.Øint(i) < Diam Then Exit Do
                 Loop
 
                 Val_Diam = Dex_PER(i + 1)
