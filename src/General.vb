@@ -13,7 +13,7 @@ Module General
     ''' Inner diameters in metres. "12x1" is 12 mm outside minus twice the 1 mm wall, giving 10 mm =
     ''' 0.01. "54x1,5" gives 51 mm = 0.051.
     ''' </summary>
-    Public Di_Cu() As Double = {0.01, 0.012, 0.013, 0.014, 0.016, 0.018, 0.02, 0.023, 0.026, 0.03, 0.034, 0.04, 0.05, 0.051, 0.061, 0.0721, 0.0849, 0.103}
+    Public Di_Cu() As Double = {0.01, 0.012, 0.013, 0.014, 0.016, 0.018, 0.02, 0.023, 0.026, 0.03, 0.034, 0.04, 0.05, 0.051, 0.06, 0.0721, 0.0849, 0.103}
     Public Di_Ag() As Double = {0.0132, 0.0167, 0.0223, 0.0279, 0.0366, 0.0425, 0.0539, 0.07, 0.08, 0.1}
     ''' <summary>
     ''' PVC_C names start with the inner diameter: "12,4/16 DN16" gives 0.0124.
@@ -363,6 +363,7 @@ Module General
                                                  "Erreur: " + ex.Message, "Sauvegarde des données",
                                                              System.Windows.Forms.MessageBoxButtons.OK,
                                                              System.Windows.Forms.MessageBoxIcon.Warning)
+            Exit Sub
         Finally
             If Not (Fich Is Nothing) Then
                 Fich.Close()
