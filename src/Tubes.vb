@@ -7,7 +7,7 @@ Public Class Cuivre
  ''' must be added or removed at the same position in all three. Diameters are in metres,
  ''' ascending. ReadOnly only stops the list being replaced; its items can still be changed.
  ''' </summary>
- Public ReadOnly Property Øint As List(Of Double) = New List(Of Double) From {0.008, 0.01, 0.012, 0.013, 0.014, 0.016, 0.018, 0.02, 0.023, 0.026, 0.03, 0.034, 0.04, 0.05, 0.051, 0.061, 0.0721, 0.0849, 0.103}
+ Public ReadOnly Property Øint As List(Of Double) = New List(Of Double) From {0.008, 0.01, 0.012, 0.013, 0.014, 0.016, 0.018, 0.02, 0.023, 0.026, 0.03, 0.034, 0.04, 0.05, 0.051, 0.06, 0.0721, 0.0849, 0.103}
  Public ReadOnly Property Øext As List(Of Double) = New List(Of Double) From {0.01, 0.012, 0.014, 0.015, 0.016, 0.018, 0.02, 0.022, 0.025, 0.028, 0.032, 0.036, 0.042, 0.052, 0.054, 0.064, 0.0761, 0.0889, 0.108}
  ''' <summary>
  ''' Names give outer diameter x wall thickness in mm with a comma decimal, e.g. "54x1,5": (0.054 -
@@ -66,7 +66,7 @@ End Class
 ''' _Nom , _Øint , _Øext des Tubes pvc + annexe
 ''' </summary> 
 Public Class PVC
- Public ReadOnly Property Øint As List(Of Double) = New List(Of Double) From {0.069, 0.077, 0.084, 0.094, 0.1036, 0.1186, 0.133, 0.152, 0.1908, 0.2378, 0.3}
+ Public ReadOnly Property Øint As List(Of Double) = New List(Of Double) From {0.069, 0.074, 0.084, 0.094, 0.1036, 0.1186, 0.133, 0.152, 0.1908, 0.2378, 0.3}
  Public ReadOnly Property Øext As List(Of Double) = New List(Of Double) From {0.075, 0.08, 0.09, 0.1, 0.11, 0.125, 0.14, 0.16, 0.2, 0.25, 0.315}
  Public ReadOnly Property Nom As List(Of String) = New List(Of String) From {"Ø75x3", "Ø80x3", "Ø90x3", "Ø100x3", "Ø110x3,2", "Ø125x3,2", "Ø140x3,5", "Ø160x4", "Ø200x4,9", "Ø250x6,2", "Ø315x7,5"}
 End Class
