@@ -407,7 +407,7 @@ Partial Module code_calcul
         End If
         If SurfPlan < 1.0# And SurfBrute < 1.0# Then
 
-        ElseIf SurfPlan < 1.0# And SurfBrute > 1.0# Then
+        ElseIf SurfPlan < 1.0# And SurfBrute >= 1.0# Then
             w.WriteString("Surface toiture: " & SurfBrute.ToString("#,##0.0") & " m²")
             w.NewLine()
             w.WriteString("Pente de la toiture: " & (Tan(PenteCouv) * 100).ToString("#0.0") & " %")
