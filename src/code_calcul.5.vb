@@ -279,8 +279,9 @@ Partial Module code_calcul
                 Else
                     ' Otherwise i moves to the first outlet on collector 1, or to the last outlet
                     ' if none is on it.
-                    For j = 1 To ._Tuyau(i).Tronçon_Aval.Count
-                        i = ._Tuyau(i).Tronçon_Aval(j - 1) - 1
+                    jt = i
+                    For j = 1 To ._Tuyau(jt).Tronçon_Aval.Count
+                        i = ._Tuyau(jt).Tronçon_Aval(j - 1) - 1
                         If ._Tuyau(i).collecteur = 1 Then
                             Exit For
                         End If
