@@ -60,8 +60,8 @@ Public Class frmConfig
         'Evènement exécuté lors d'un clique sur le bouton BtnQuit
         'Permet de fermer le formulaire de configuration
         '==============================================================
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
 
     End Sub
     '=====================================================================================
@@ -78,8 +78,8 @@ Public Class frmConfig
             ' When a field is invalid the form stays open with the error bubbles showing.
             If Verif = False Then Exit Sub
 
-            Me.Dispose()
             Me.Close()
+            Me.Dispose()
         Catch ex As Exception
             MessageBox.Show("Erreur lors de la lecture du formulaire:  " & Environment.NewLine & ex.Message & ex.StackTrace, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Hand)
         End Try
@@ -400,6 +400,7 @@ Public Class frmConfig
             Fichier.Flush()
         Catch ex As Exception
             MsgBox("Le fichier n'a pas pu être ouvert ou écrit" & Environment.NewLine & "Vérifiez que le nom du fichier et son chemin d'accès soient exact" & Environment.NewLine & Environment.NewLine & "Exception: " & ex.Message, MsgBoxStyle.Exclamation, "Module écriture fichier génération poteau")
+            Throw
         Finally
             ' Fichier stays Nothing if CreateText throws, hence the test before closing.
             If Not Fichier Is Nothing Then
