@@ -298,10 +298,9 @@ Public Class frmDebitProbable
         rtf.WriteString("-  Débits suivant DTU 60.11 d'octobre 1988")
         rtf.NewLine()
         rtf.WriteString("-  Coefficients de simultanéité suivant DTU ")
-        ' A blank or non-numeric coefficient makes CDbl throw. The error is swallowed and
-        ' Coef_simult keeps its default 0, so the note reads 0.00 and any probable flow computed
-        ' below is 0. CDbl follows the current culture, so the decimal separator typed must match
-        ' it.
+        ' A blank or non-numeric coefficient makes CDbl throw. A message is then shown and the
+        ' calculation stops. CDbl follows the current culture, so the decimal separator typed must
+        ' match it.
         Try
             If Me.RbtnCoefHabitation.Checked = True Then
                 Coef_simult = 1
@@ -311,6 +310,8 @@ Public Class frmDebitProbable
                 Coef_simult = CDbl(TxtCoefCorrectHotel.Text)
             End If
         Catch ex As Exception
+            MessageBox.Show("Coefficient de correction invalide", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
         End Try
         ' Exact comparison, so a typed coefficient of 1 is reported the same way as the Habitation
         ' choice.
@@ -754,7 +755,8 @@ Public Class frmDebitProbable
                 Coef_simult_EC = CDbl(TxtCoefCorrectHotelEC.Text)
             End If
         Catch ex As Exception
-
+            MessageBox.Show("Coefficient de correction invalide", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
         End Try
         If Coef_simult_EC = 1 Then
             rtf.WriteString("sans coefficient de correction (= 1).")
@@ -940,8 +942,8 @@ Public Class frmDebitProbable
                     Dim chemin As String = My.Application.Info.DirectoryPath
                     Dim psi As New System.Diagnostics.ProcessStartInfo("wordpad.exe")
                     psi.WindowStyle = ProcessWindowStyle.Normal
-                    psi.Arguments = Fichier_NotedeCalcul
-                    Process.Start(psi.Arguments)
+                    psi.Arguments = """" & Fichier_NotedeCalcul & """"
+                    Process.Start(psi)
                 Case 3
                     Dim chemin As String = My.Application.Info.DirectoryPath
                     Dim psi As New System.Diagnostics.ProcessStartInfo("word.exe")
@@ -972,8 +974,8 @@ Public Class frmDebitProbable
                     Dim chemin As String = My.Application.Info.DirectoryPath
                     Dim psi As New System.Diagnostics.ProcessStartInfo("wordpad.exe")
                     psi.WindowStyle = ProcessWindowStyle.Normal
-                    psi.Arguments = Fichier_NotedeCalcul
-                    Process.Start(psi.Arguments)
+                    psi.Arguments = """" & Fichier_NotedeCalcul & """"
+                    Process.Start(psi)
                 Case 3
                     Dim chemin As String = My.Application.Info.DirectoryPath
                     Dim psi As New System.Diagnostics.ProcessStartInfo("word.exe")
