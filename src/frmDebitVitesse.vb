@@ -53,14 +53,14 @@ Public Class frmDebitVitesse
         'Controle sur le premier champ à renseigner.
         'Vitesse
         If RbtnDebit.Checked = True Then
-            ' If validation fails, i keeps its default 0 and the grids below are still filled,
-            ' with zero flows; only the error icon tells the user.
-            If gestionderreur(TxtVitesse) = True Then i = CDbl(TxtVitesse.Text)
+            ' If validation fails, the grids are left untouched and the error icon tells the
+            ' user.
+            If gestionderreur(TxtVitesse) = True Then i = CDbl(TxtVitesse.Text) Else Exit Sub
         End If
 
         'Debit
         If RbtnVitesse.Checked = True Then
-            If gestionderreur(TxtDebit) = True Then j = CDbl(TxtDebit.Text)
+            If gestionderreur(TxtDebit) = True Then j = CDbl(TxtDebit.Text) Else Exit Sub
         End If
 
         'Tube cuivre
