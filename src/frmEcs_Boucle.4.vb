@@ -201,8 +201,8 @@ Partial Public Class frmEcs_Boucle
                     Dim SourcePath As String = My.Application.Info.DirectoryPath
                     Dim p As System.Diagnostics.ProcessStartInfo = New System.Diagnostics.ProcessStartInfo("wordpad.exe")
                     p.WindowStyle = ProcessWindowStyle.Normal
-                    p.Arguments = Fichier_NotedeCalcul
-                    Process.Start(p.Arguments)
+                    p.Arguments = """" & Fichier_NotedeCalcul & """"
+                    Process.Start(p)
                 Case 3
                     Dim SourcePath As String = My.Application.Info.DirectoryPath
                     Dim p As System.Diagnostics.ProcessStartInfo = New System.Diagnostics.ProcessStartInfo("word.exe")
