@@ -167,8 +167,8 @@ Partial Public Class frmEvacEP
                     Case 2
                         Dim psiWordpad As New ProcessStartInfo("wordpad.exe")
                         psiWordpad.WindowStyle = ProcessWindowStyle.Normal
-                        psiWordpad.Arguments = Fichier_NotedeCalcul
-                        Process.Start(psiWordpad.Arguments)
+                        psiWordpad.Arguments = """" & Fichier_NotedeCalcul & """"
+                        Process.Start(psiWordpad)
                     Case 3
                         Dim psiWord As New ProcessStartInfo("word.exe")
                         psiWord.WindowStyle = ProcessWindowStyle.Normal
@@ -464,8 +464,8 @@ Partial Public Class frmEvacEP
                     Case 2
                         Dim psiWordpad As New ProcessStartInfo("wordpad.exe")
                         psiWordpad.WindowStyle = ProcessWindowStyle.Normal
-                        psiWordpad.Arguments = Fichier_NotedeCalcul
-                        Process.Start(psiWordpad.Arguments)
+                        psiWordpad.Arguments = """" & Fichier_NotedeCalcul & """"
+                        Process.Start(psiWordpad)
                     Case 3
                         Dim psiWord As New ProcessStartInfo("word.exe")
                         psiWord.WindowStyle = ProcessWindowStyle.Normal
