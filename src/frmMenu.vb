@@ -61,8 +61,8 @@ Public Class frmMenu
                 ' and does not stop loading of the configuration.
                 Try
                     Dim aide As String = Directory.GetCurrentDirectory().ToString() & "\Aide.zip"
-                    ' The folder is created before extraction, so after a failed extraction it
-                    ' remains and later starts skip this block because the folder exists.
+                    ' The folder is created before extraction and removed again if extraction
+                    ' fails, so a later start retries the extraction.
                     My.Computer.FileSystem.CreateDirectory(Directory.GetCurrentDirectory().ToString & "\Aide")
                     Dim direct As String = Directory.GetCurrentDirectory().ToString() & "\Aide"
                     ' Aide.zip is expected next to the other working folders in the current
@@ -70,6 +70,12 @@ Public Class frmMenu
                     ' file already exists.
                     System.IO.Compression.ZipFile.ExtractToDirectory(aide, direct)
                 Catch ex As Exception
+                    Try
+                        If My.Computer.FileSystem.DirectoryExists(Directory.GetCurrentDirectory().ToString & "\Aide") Then
+                            My.Computer.FileSystem.DeleteDirectory(Directory.GetCurrentDirectory().ToString & "\Aide", FileIO.DeleteDirectoryOption.DeleteAllContents)
+                        End If
+                    Catch
+                    End Try
                     MessageBox.Show("Problème de décompression du fichier Aide.zip" & Environment.NewLine &
                                    "Exception: " & ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 End Try
