@@ -58,7 +58,7 @@ Public Class frmProdECS
 
     Private Sub frmProdECS_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
         LblResult.Text = ""
-        txtTprod.Focus()
+        Me.ActiveControl = txtTprod
     End Sub
 
 End Class
