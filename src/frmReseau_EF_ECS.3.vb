@@ -381,8 +381,8 @@ Partial Class frmReseau_EF_ECS
                     ' This is the last step, so no Exit Sub is needed here; Verif still comes back
                     ' False.
                     Verif = False
-                    MessageBox.Show("Aucun élément n'a été sélectionné dans la liste des appareils pour la dernière ligne.", "Onglet Exutoire", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                    EP1.SetError(Me.Cb8App, "le champ n'a pas été sélectionné!!")
+                    MessageBox.Show("Aucun élément n'a été sélectionné dans la liste des matériaux.", "Onglet Exutoire", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    EP1.SetError(Me.CbExutMat, "le champ n'a pas été sélectionné!!")
                 Case 0 'acier
                     exut.Mat = 1
                 Case 1 'cu
