@@ -718,6 +718,10 @@ Public Class Installation
                             Reseau.Collecteur_D_Nbre += 1
                             Collecteur_Or(Reseau.Collecteur_D_Nbre) = Tampon_Aval
                             _Tuyau(Tampon_Aval - 1).collecteur = Reseau.Collecteur_D_Nbre
+                            ReDim Preserve Collecteur_Suivant(Reseau.Collecteur_D_Nbre)
+                            ReDim Preserve Collecteur_Termine(Reseau.Collecteur_D_Nbre)
+                            Collecteur_Suivant(Reseau.Collecteur_D_Nbre) = Tampon_Aval
+                            Collecteur_Termine(Reseau.Collecteur_D_Nbre) = False
                         Else
                             'dans le cas où il devrait déjà avoir un collecteur d'affecter(généralement une erreur) -> si collecteur affecté <> compteur_collecteur
                         End If
@@ -932,6 +936,10 @@ Public Class Installation
                             Reseau.Collecteur_R_Nbre += 1
                             Collecteur_Or_R(Reseau.Collecteur_R_Nbre) = Tampon_Aval
                             _TuyauR(Tampon_Aval - 1).collecteur = Reseau.Collecteur_R_Nbre
+                            ReDim Preserve Collecteur_Suivant(Reseau.Collecteur_R_Nbre)
+                            ReDim Preserve Collecteur_Termine(Reseau.Collecteur_R_Nbre)
+                            Collecteur_Suivant(Reseau.Collecteur_R_Nbre) = Tampon_Aval
+                            Collecteur_Termine(Reseau.Collecteur_R_Nbre) = False
                         Else
                             'dans le cas où il devrait déjà avoir un collecteur d'affecter(généralement une erreur) -> si collecteur affecté <> compteur_collecteur
                         End If
