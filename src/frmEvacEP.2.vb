@@ -130,8 +130,8 @@ Partial Public Class frmEvacEP
                         Dim Executable_Dir = My.Application.Info.DirectoryPath
                         Dim wordpadProcessInfo = New ProcessStartInfo("wordpad.exe")
                         wordpadProcessInfo.WindowStyle = ProcessWindowStyle.Normal
-                        wordpadProcessInfo.Arguments = Fichier_NotedeCalcul
-                        System.Diagnostics.Process.Start(wordpadProcessInfo.Arguments)
+                        wordpadProcessInfo.Arguments = """" & Fichier_NotedeCalcul & """"
+                        System.Diagnostics.Process.Start(wordpadProcessInfo)
                     Case 3
                         'Word
                         Dim Executable_Dir = My.Application.Info.DirectoryPath
@@ -331,8 +331,8 @@ Partial Public Class frmEvacEP
                         Dim Executable_Dir = My.Application.Info.DirectoryPath
                         Dim wordpadProcessInfo = New ProcessStartInfo("wordpad.exe")
                         wordpadProcessInfo.WindowStyle = ProcessWindowStyle.Normal
-                        wordpadProcessInfo.Arguments = Fichier_NotedeCalcul
-                        System.Diagnostics.Process.Start(wordpadProcessInfo.Arguments)
+                        wordpadProcessInfo.Arguments = """" & Fichier_NotedeCalcul & """"
+                        System.Diagnostics.Process.Start(wordpadProcessInfo)
                     Case 3
                         'Word
                         Dim Executable_Dir = My.Application.Info.DirectoryPath
@@ -516,8 +516,8 @@ Partial Public Class frmEvacEP
                         Dim Executable_Dir = My.Application.Info.DirectoryPath
                         Dim wordpadProcessInfo = New ProcessStartInfo("wordpad.exe")
                         wordpadProcessInfo.WindowStyle = ProcessWindowStyle.Normal
-                        wordpadProcessInfo.Arguments = Fichier_NotedeCalcul
-                        System.Diagnostics.Process.Start(wordpadProcessInfo.Arguments)
+                        wordpadProcessInfo.Arguments = """" & Fichier_NotedeCalcul & """"
+                        System.Diagnostics.Process.Start(wordpadProcessInfo)
                     Case 3
                         'Word
                         Dim Executable_Dir = My.Application.Info.DirectoryPath

@@ -37,8 +37,8 @@ Public Class frmEvacEU
                     Case 2
                         Dim wordpadProcessInfo = New ProcessStartInfo("wordpad.exe")
                         wordpadProcessInfo.WindowStyle = ProcessWindowStyle.Normal
-                        wordpadProcessInfo.Arguments = Fichier_NotedeCalcul
-                        System.Diagnostics.Process.Start(wordpadProcessInfo.Arguments)
+                        wordpadProcessInfo.Arguments = """" & Fichier_NotedeCalcul & """"
+                        System.Diagnostics.Process.Start(wordpadProcessInfo)
                     Case 3
                         'Word
                         Dim word As New ProcessStartInfo("word.exe")

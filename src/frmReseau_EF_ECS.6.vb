@@ -879,8 +879,8 @@ Partial Public Class frmReseau_EF_ECS
                 Case 2
                     Dim p As New ProcessStartInfo("wordpad.exe")
                     p.WindowStyle = ProcessWindowStyle.Normal
-                    p.Arguments = Fichier_NotedeCalcul
-                    Process.Start(p.Arguments)
+                    p.Arguments = """" & Fichier_NotedeCalcul & """"
+                    Process.Start(p)
                 Case 3
                     Dim p As New ProcessStartInfo("word.exe")
                     p.WindowStyle = ProcessWindowStyle.Normal
