@@ -29,7 +29,7 @@ Public Class frmLoiMelange
 
             lblECdebit.Visible = True
             txtECdebit.Visible = True
-            txtECdebit.Focus()
+            Me.ActiveControl = txtECdebit
 
             lblECtemp.Visible = True
             txtECtemp.Visible = True
