@@ -82,9 +82,11 @@ Public Class CalculatorTests
         Assert.Equal("12x1", f.Dgv1.Item(0, 0).Value)
         Assert.Equal("0,08", f.Dgv1.Item(1, 0).Value)
         Assert.Equal("108x2,5", f.Dgv1.Item(0, f.Dgv1.RowCount - 1).Value)
+        Assert.Equal({"64x2", "2,83"}, {f.Dgv1.Item(0, 14).Value, f.Dgv1.Item(1, 14).Value}) ' 60 mm intérieur
         f.TxtVitesse.Text = "x"
         Click(f.BtnCalcul)
         Assert.NotEqual("", f.EP1.GetError(f.TxtVitesse))
+        Assert.Equal("0,08", f.Dgv1.Item(1, 0).Value) ' la table reste
         f.Close()
     End Sub
 
@@ -101,6 +103,15 @@ Public Class CalculatorTests
         Click(f.BtnCalcul)
         Assert.Contains("partie collective", f.LblDebEFPond.Text)
         Assert.Equal("0,38", f.lblDebitEFSPond.Text)
+        ' Y entre 13 et 14: le diamètre croît de 20 à 21 mm
+        f.ChkbDebProbEF.Checked = False
+        f.NudRob1_2.Value = 6
+        Click(f.BtnCalcul)
+        Assert.Equal("20,5", f.LblDiamEF.Text)
+        ' Ecole sans coefficient: message, pas de débit nul
+        f.RbtnCoefEcole.Checked = True
+        Click(f.BtnCalcul)
+        Assert.Contains(Messages, Function(m) m.Contains("Coefficient de correction invalide"))
         f.Close()
     End Sub
 

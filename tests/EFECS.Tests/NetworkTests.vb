@@ -179,4 +179,23 @@ Public Class NetworkTests
         Assert.Contains("10,60018x1", note)
         f.Close()
     End Sub
+
+    <Fact>
+    Public Sub Branch_collector_that_splits_again_opens_a_third_collector()
+        NewRunFolder()
+        Dim f = Open(Of EF_ECS.frmReseau_EF_ECS)(Menu().BtnDimEF)
+        f.Cb1App.SelectedIndex = 3 ' évier
+        f.CbExutMat.SelectedIndex = 1
+        f.Tc1.SelectedIndex = 1
+        ' 1 se partage en 2 et 3, 3 en 6 et 7, 6 en 8 et 9, 9 en 12 et 13: le collecteur 2 en ouvre un troisième
+        Dim amonts = {"", "1", "1", "2", "2", "3", "3", "6", "6", "7", "7", "9", "9"}
+        For n = 1 To amonts.Length
+            If {1, 2, 3, 6, 7, 9}.Contains(n) Then Section(f, amonts(n - 1), "5", "0") Else Section(f, amonts(n - 1), "5", "0", "Exutoire n°1", "1")
+            Click(f.BtnTrPlus)
+        Next
+        Dim note = CalculNote(f.BtnCalcul)
+        Assert.Contains("Collecteur 3", note)
+        Assert.DoesNotContain(Messages, Function(m) m.Contains("Erreur"))
+        f.Close()
+    End Sub
 End Class

@@ -80,6 +80,10 @@ Public Class RainWaterTests
         Dim rows = Enumerable.Range(0, f.Dgv1.RowCount).Select(Function(i) f.Dgv1.Item(2, i).Value & " " & f.Dgv1.Item(4, i).Value)
         Assert.Equal({"104 Ø125x3,2", "92 Ø100x3", "86 Ø100x3", "83 Ø90x3", "79 Ø90x3"}, rows)
         AssertNoteShown(f.BtnTb4Edit, "Ø125x3,2")
+        f.TxtTb4SurfPlan.Text = "85"
+        Click(f.BtnTb4Calcul)
+        Assert.Equal("75 Ø90x3", rows.Last()) ' Ø80x3: 74 mm intérieur
+        f.TxtTb4SurfPlan.Text = "100"
 
         f.RbtnTb4PenteImpose.Checked = True
         f.TxtTb4PenteConduit.Text = "2"
