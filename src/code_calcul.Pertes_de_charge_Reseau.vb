@@ -371,11 +371,11 @@ Partial Module code_calcul
         Try
             Vitesse = Q / (Math.PI * Diam ^ 2 / 4)
             Select Case Reseau.Modele_Calcul
-                Case 1
+                Case Modele_de_Calcul.EauFroide
                     ' J = c·(V⁷/D)^0.25 / D = c·V^1.75 / D^1.25. For example, V = 1 m/s and D =
                     ' 0.02 m with c = 0.00092 give 0.00092 × 133 = 0.122 mCE/m.
                     Coef = 0.00092 * (((Vitesse ^ 7) / Diam) ^ 0.25) / Diam
-                Case 2
+                Case Modele_de_Calcul.EauChaude
                     Coef = 0.00046 * (((Vitesse ^ 7) / Diam) ^ 0.25) / Diam
                 Case Else
                     ' Any model code other than 1 or 2 returns 0 and stops the calculation through

@@ -143,10 +143,10 @@ Partial Module code_calcul
                         ' unchanged.
                         Select Case General.Reseau.Modele_Calcul
 
-                            Case 1
+                            Case Modele_de_Calcul.EauFroide
                                 tr.Qbrut += el.Q_ES * tr.Exut_nbType(j - 1)
 
-                            Case 2
+                            Case Modele_de_Calcul.EauChaude
                                 tr.Qbrut += el.Q_EC * tr.Exut_nbType(j - 1)
                         End Select
 
@@ -331,10 +331,10 @@ Partial Module code_calcul
 
                                 Select Case General.Reseau.Modele_Calcul
 
-                                    Case 1
+                                    Case Modele_de_Calcul.EauFroide
                                         troncon.Qbrut += el.Q_ES * troncon.Exut_nbType(j - 1)
 
-                                    Case 2
+                                    Case Modele_de_Calcul.EauChaude
                                         troncon.Qbrut += el.Q_EC * troncon.Exut_nbType(j - 1)
                                 End Select
 
@@ -481,10 +481,10 @@ Partial Module code_calcul
                         troncon.Appareils_Nbre += el.App_nb * troncon.Exut_nbType(j - 1)
 
                         Select Case General.Reseau.Modele_Calcul
-                            Case 1
+                            Case Modele_de_Calcul.EauFroide
                                 troncon.Qbrut += el.Q_ES * troncon.Exut_nbType(j - 1)
 
-                            Case 2
+                            Case Modele_de_Calcul.EauChaude
                                 troncon.Qbrut += el.Q_EC * troncon.Exut_nbType(j - 1)
                         End Select
 
@@ -630,10 +630,10 @@ Partial Module code_calcul
                                 tron.Appareils_Nbre += el.App_nb * tron.Exut_nbType(j - 1)
 
                                 Select Case General.Reseau.Modele_Calcul
-                                    Case 1
+                                    Case Modele_de_Calcul.EauFroide
                                         tron.Qbrut += el.Q_ES * tron.Exut_nbType(j - 1)
 
-                                    Case 2
+                                    Case Modele_de_Calcul.EauChaude
                                         tron.Qbrut += el.Q_EC * tron.Exut_nbType(j - 1)
                                 End Select
 

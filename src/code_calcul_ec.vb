@@ -30,9 +30,9 @@ Partial Module code_calcul
             ' Modele_Calcul 1 is cold water and 2 is hot water. Any other value writes no title
             ' here.
             Select Case .Modele_Calcul
-                Case 1
+                Case Modele_de_Calcul.EauFroide
                     rtfw1.WriteString("Note de calcul de dimensionnement de réseau eau froide sanitaire")
-                Case 2
+                Case Modele_de_Calcul.EauChaude
                     rtfw1.WriteString("Note de calcul de dimensionnement de réseau eau chaude sanitaire")
             End Select
 
@@ -198,10 +198,10 @@ Partial Module code_calcul
                         rtfw1.WriteString(" - coefficient simultanéité = " & Exu.Yind.ToString("#0.00") & " < 15 - Application des conditions de simultanéité des parties individuelles.")
                         rtfw1.NewLine()
                         Select Case Reseau.Modele_Calcul
-                            Case 1
+                            Case Modele_de_Calcul.EauFroide
                                 rtfw1.WriteString(" - débit brut total: " & Exu.Q_ES.ToString("#0.000") & " L/s.")
                                 rtfw1.NewLine()
-                            Case 2
+                            Case Modele_de_Calcul.EauChaude
                                 rtfw1.WriteString(" - débit brut total: " & Exu.Q_EC.ToString("#0.000") & " L/s.")
                                 rtfw1.NewLine()
                         End Select
@@ -225,10 +225,10 @@ Partial Module code_calcul
                         ' gives a probable flow of 0.60 L/s.
                         a = .Ycoef * 0.8 / Pow(Exu.App_nb - 1, 0.5)
                         Select Case Reseau.Modele_Calcul
-                            Case 1
+                            Case Modele_de_Calcul.EauFroide
                                 e = a * Exu.Q_ES
 
-                            Case 2
+                            Case Modele_de_Calcul.EauChaude
                                 e = a * Exu.Q_EC
                         End Select
                         rtfw1.WriteString(" - coefficient simultanéité = " & a.ToString("#0.000") & "  pour Qprob = " & e.ToString("#0.00") & "  L/s")
@@ -278,7 +278,7 @@ Partial Module code_calcul
             pdc_totale = .PdcVanne + .PdcCompteur + .PdcDisconnecteur + .PdcFiltre + .PdcReduc
 
             ' Only the hot water network also passes through the hot water preparation equipment.
-            If Reseau.Modele_Calcul = 2 Then
+            If Reseau.Modele_Calcul = Modele_de_Calcul.EauChaude Then
                 pdc_totale = pdc_totale + .PdcPrepECS
             End If
 
@@ -291,10 +291,10 @@ Partial Module code_calcul
             ' value.
             Pertes_de_charge_Reseau_EF_ECS(pdc_totale, Verif, rtfw1)
             Select Case .Modele_Calcul
-                Case 1
+                Case Modele_de_Calcul.EauFroide
                     ' The timestamp in the name keeps successive reports apart.
                     note_de_calcul = "Ndc_EF_" & Mise_en_Forme(DateTime.Now) & ".rtf"
-                Case 2
+                Case Modele_de_Calcul.EauChaude
                     note_de_calcul = "Ndc_ECS_" & Mise_en_Forme(DateTime.Now) & ".rtf"
             End Select
 

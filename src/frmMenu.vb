@@ -133,7 +133,7 @@ Public Class frmMenu
         Affichage = 1
         ' The same form serves both networks; 2 selects hot water here and 1 selects cold water in
         ' BtnDimEF_Click, and it must be set before Show.
-        Reseau.Modele_Calcul = 2
+        Reseau.Modele_Calcul = Modele_de_Calcul.EauChaude
         A.Show()
         ' Only clears the local reference; the shown form stays open and usable.
         A = Nothing
@@ -150,7 +150,7 @@ Public Class frmMenu
         Affichage = 1
         ' 1 selects the cold water calculation in the shared network form; set before Show, as in
         ' BtnDimEC_Click.
-        Reseau.Modele_Calcul = 1
+        Reseau.Modele_Calcul = Modele_de_Calcul.EauFroide
         A.Show()
         A = Nothing
     End Sub
@@ -165,7 +165,7 @@ Public Class frmMenu
         Dim A As New frmEcs_Boucle()
         Affichage = 1
         ' The loop carries hot water, as in BtnDimEC_Click.
-        Reseau.Modele_Calcul = 2
+        Reseau.Modele_Calcul = Modele_de_Calcul.EauChaude
         A.Show()
         A = Nothing
     End Sub
