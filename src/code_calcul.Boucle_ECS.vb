@@ -613,15 +613,15 @@ Partial Module code_calcul
 
                 'Type de matériau
                 Select Case .Mat
-                    Case 1
+                    Case Mat_Tuy.Cuivre
                         Inter = "Cuivre"
-                    Case 2
+                    Case Mat_Tuy.Acier_Galvanisé
                         Inter = "Acier Galva."
-                    Case 3
+                    Case Mat_Tuy.PER
                         Inter = "PER"
-                    Case 4
+                    Case Mat_Tuy.Multi_Couche
                         Inter = "Multicouche"
-                    Case 5
+                    Case Mat_Tuy.PVC_Chloré
                         Inter = "PVC-C"
                 End Select
 
@@ -701,15 +701,15 @@ Partial Module code_calcul
 
                 'Type de matériau
                 Select Case .Mat
-                    Case 1
+                    Case Mat_Tuy.Cuivre
                         Inter = "Cuivre"
-                    Case 2
+                    Case Mat_Tuy.Acier_Galvanisé
                         Inter = "Acier Galva."
-                    Case 3
+                    Case Mat_Tuy.PER
                         Inter = "PER"
-                    Case 4
+                    Case Mat_Tuy.Multi_Couche
                         Inter = "Multicouche"
-                    Case 5
+                    Case Mat_Tuy.PVC_Chloré
                         Inter = "PVC-C"
                 End Select
 

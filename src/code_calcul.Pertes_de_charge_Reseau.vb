@@ -218,7 +218,7 @@ Partial Module code_calcul
         Dim diam_th As Double = Math.Sqrt(4 * Q / (V * Math.PI))
         Dim Index_diam As Integer
         Select Case Matiere_Tube
-            Case 1
+            Case Mat_Tuy.Cuivre
                 '    'cuivre
                 Index_diam = UBound(Di_Cu)
                 ' The scan goes down from the top of the table and stops at the first size below
@@ -234,7 +234,7 @@ Partial Module code_calcul
                     End If
                 Loop Until Di_Cu(Index_diam) < diam_th
                 diam = Di_Cu(Index_diam + 1)
-            Case 2
+            Case Mat_Tuy.Acier_Galvanisé
                 '    'acier galvanisé
                 Index_diam = UBound(Di_Ag)
                 Do
@@ -245,7 +245,7 @@ Partial Module code_calcul
                     End If
                 Loop Until Di_Ag(Index_diam) < diam_th
                 diam = Di_Ag(Index_diam + 1)
-            Case 3
+            Case Mat_Tuy.PER
                 '    '  PER
                 Index_diam = UBound(Di_PER)
                 Do
@@ -256,7 +256,7 @@ Partial Module code_calcul
                     End If
                 Loop Until Di_PER(Index_diam) < diam_th
                 diam = Di_PER(Index_diam + 1)
-            Case 4
+            Case Mat_Tuy.Multi_Couche
                 '    'multicouche
                 Index_diam = UBound(Di_MultiC)
                 Do
@@ -267,7 +267,7 @@ Partial Module code_calcul
                     End If
                 Loop Until Di_MultiC(Index_diam) < diam_th
                 diam = Di_MultiC(Index_diam + 1)
-            Case 5
+            Case Mat_Tuy.PVC_Chloré
                 '    'Pvc Collé
                 Index_diam = UBound(Di_PVC_C)
                 Do
@@ -295,7 +295,7 @@ Partial Module code_calcul
         ' This uses the same snapping as Calcul_diametre, but the imposed diameter is rounded up
         ' to the next listed size.
         Select Case Matiere_Tube
-            Case 1
+            Case Mat_Tuy.Cuivre
                 '    'cuivre
                 Index_diam = UBound(Di_Cu)
                 Do
@@ -306,7 +306,7 @@ Partial Module code_calcul
                     End If
                 Loop Until Di_Cu(Index_diam) < diam_th
                 diam_d = Di_Cu(Index_diam + 1)
-            Case 2
+            Case Mat_Tuy.Acier_Galvanisé
                 '    'acier galvanisé
                 Index_diam = UBound(Di_Ag)
                 Do
@@ -317,7 +317,7 @@ Partial Module code_calcul
                     End If
                 Loop Until Di_Ag(Index_diam) < diam_th
                 diam_d = Di_Ag(Index_diam + 1)
-            Case 3
+            Case Mat_Tuy.PER
                 '    '  PER
                 Index_diam = UBound(Di_PER)
                 Do
@@ -328,7 +328,7 @@ Partial Module code_calcul
                     End If
                 Loop Until Di_PER(Index_diam) < diam_th
                 diam_d = Di_PER(Index_diam + 1)
-            Case 4
+            Case Mat_Tuy.Multi_Couche
                 '    'multicouche
                 Index_diam = UBound(Di_MultiC)
                 Do
@@ -339,7 +339,7 @@ Partial Module code_calcul
                     End If
                 Loop Until Di_MultiC(Index_diam) < diam_th
                 diam_d = Di_MultiC(Index_diam + 1)
-            Case 5
+            Case Mat_Tuy.PVC_Chloré
                 '    'Pvc Collé
                 Index_diam = UBound(Di_PVC_C)
                 Do

@@ -443,7 +443,7 @@ Partial Module code_calcul
 
         Select Case Matiere_Tube
 
-            Case 1 'Cuivre
+            Case Mat_Tuy.Cuivre
 
                 Dim Dex_Cui() As Double = {0.01, 0.012, 0.014, 0.015, 0.016, 0.018, 0.02, 0.022, 0.025, 0.028, 0.032, 0.036, 0.042, 0.052, 0.054, 0.064, 0.0761, 0.0889, 0.108}
 
@@ -467,7 +467,7 @@ Partial Module code_calcul
 
                 Val_Diam = Dex_Cui(i + 1)
 
-            Case 2 'Acier Galvanisé
+            Case Mat_Tuy.Acier_Galvanisé
 
                 Dim Dex_AG() As Double = {0.017, 0.021, 0.027, 0.034, 0.042, 0.049, 0.06, 0.076, 0.09, 0.115}
 
@@ -483,7 +483,7 @@ Partial Module code_calcul
 
                 Val_Diam = Dex_AG(i + 1)
 
-            Case 3 'PER
+            Case Mat_Tuy.PER
 
                 Dim Dex_PER() As Double = {0.012, 0.016, 0.02, 0.025, 0.026}
 
@@ -499,7 +499,7 @@ Partial Module code_calcul
 
                 Val_Diam = Dex_PER(i + 1)
 
-            Case 4 'Multi couche
+            Case Mat_Tuy.Multi_Couche
 
                 Dim Dex_MultiC() As Double = {0.014, 0.016, 0.02, 0.026, 0.032}
 
@@ -516,7 +516,7 @@ Partial Module code_calcul
                 Val_Diam = Dex_MultiC(i + 1)
 
 
-            Case 5 'PVC Collé
+            Case Mat_Tuy.PVC_Chloré 'PVC Collé
 
                 Dim Dex_PVC_C() As Double = {0.016, 0.02, 0.025, 0.032, 0.04, 0.05}
 
@@ -550,7 +550,7 @@ Partial Module code_calcul
 
         Select Case Matiere_Tube
 
-            Case 1 'Cuivre
+            Case Mat_Tuy.Cuivre
 
                 i = 0
                 ' T_Cu.Øint must be in rising order and index-aligned with T_Cu.Nom, since the
@@ -561,7 +561,7 @@ Partial Module code_calcul
                 libel = T_Cu.Nom(i).ToString()
 
 
-            Case 2 'Acier Galvanisé
+            Case Mat_Tuy.Acier_Galvanisé
 
                 i = 0
                 For i = 0 To T_AG.Øint.Count() - 1
@@ -569,7 +569,7 @@ Partial Module code_calcul
                 Next
                 libel = T_AG.Nom(i).ToString()
 
-            Case 3 'PER
+            Case Mat_Tuy.PER
 
                 i = 0
                 For i = 0 To T_PER.Øint.Count() - 1
@@ -578,7 +578,7 @@ Partial Module code_calcul
                 libel = T_PER.Nom(i).ToString()
 
 
-            Case 4 'Multi couche
+            Case Mat_Tuy.Multi_Couche
 
                 i = 0
                 For i = 0 To T_MultiC.Øint.Count() - 1
@@ -587,7 +587,7 @@ Partial Module code_calcul
                 libel = T_MultiC.Nom(i).ToString()
 
 
-            Case 5 'PVC Collé
+            Case Mat_Tuy.PVC_Chloré 'PVC Collé
 
                 i = 0
                 For i = 0 To T_PVC_C.Øint.Count() - 1

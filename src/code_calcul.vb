@@ -30,13 +30,13 @@ Partial Module code_calcul
         ' Pipe 0 is read unconditionally, so the network must hold at least one pipe. Codes 1 to 4
         ' are the only ones that add a material to the sentence.
         Select Case General.Reseau._Tuyau(0).Mat
-            Case 1
+            Case Mat_Tuy.Cuivre
                 Str = Str & "tuyauteries en cuivre"
-            Case 2
+            Case Mat_Tuy.Acier_Galvanisé
                 Str = Str & "tuyauteries en acier galvanisé"
-            Case 3
+            Case Mat_Tuy.PER
                 Str = Str & "tuyauteries en PER"
-            Case 4
+            Case Mat_Tuy.Multi_Couche
                 Str = Str & "tuyauteries en multicouche"
         End Select
 
@@ -46,13 +46,13 @@ Partial Module code_calcul
             If General.Reseau._Tuyau(m - 1).Mat <> General.Reseau._Tuyau(0).Mat Then
 
                 Select Case General.Reseau._Tuyau(m - 1).Mat
-                    Case 1
+                    Case Mat_Tuy.Cuivre
                         Str = Str & " et en cuivre"
-                    Case 2
+                    Case Mat_Tuy.Acier_Galvanisé
                         Str = Str & " et en galvanisé"
-                    Case 3
+                    Case Mat_Tuy.PER
                         Str = Str & " et en PER"
-                    Case 4
+                    Case Mat_Tuy.Multi_Couche
                         Str = Str & " et en multicouche"
 
                 End Select

@@ -123,15 +123,15 @@ Partial Public Class frmEcs_Boucle
             ' Affichage_TronçonBcl_NON_Vierge.
             Select Case CbMatièreR.SelectedIndex
                 Case 0
-                    Tuy.Mat = 1 'cuivre
+                    Tuy.Mat = Mat_Tuy.Cuivre
                 Case 1
-                    Tuy.Mat = 2 'acier galvanisé
+                    Tuy.Mat = Mat_Tuy.Acier_Galvanisé
                 Case 2
-                    Tuy.Mat = 3 'pvc
+                    Tuy.Mat = Mat_Tuy.PER
                 Case 3
-                    Tuy.Mat = 4 'multicouche
+                    Tuy.Mat = Mat_Tuy.Multi_Couche
                 Case 4
-                    Tuy.Mat = 5 'PVC_C
+                    Tuy.Mat = Mat_Tuy.PVC_Chloré
             End Select
             EP1.SetError(CbMatièreR, "")
         Else
@@ -298,15 +298,15 @@ Partial Public Class frmEcs_Boucle
             ' CbMatièreR_SelectedIndexChanged, which reloads the size list, so this must run
             ' before the size name is set below.
             Select Case ._TuyauR(i).Mat
-                Case 1
+                Case Mat_Tuy.Cuivre
                     CbMatièreR.SelectedIndex = 0
-                Case 2
+                Case Mat_Tuy.Acier_Galvanisé
                     CbMatièreR.SelectedIndex = 1
-                Case 3
+                Case Mat_Tuy.PER
                     CbMatièreR.SelectedIndex = 2
-                Case 4
+                Case Mat_Tuy.Multi_Couche
                     CbMatièreR.SelectedIndex = 3
-                Case 5
+                Case Mat_Tuy.PVC_Chloré
                     CbMatièreR.SelectedIndex = 4
             End Select
             ' The size is chosen by its displayed name. That name must match an entry of the list

@@ -631,15 +631,15 @@ Partial Public Class frmReseau_EF_ECS
         If CbMatière.SelectedIndex > -1 Then
             Select Case CbMatière.SelectedIndex
                 Case 0
-                    Tuy.Mat = 1
+                    Tuy.Mat = Mat_Tuy.Cuivre
                 Case 1
-                    Tuy.Mat = 2
+                    Tuy.Mat = Mat_Tuy.Acier_Galvanisé
                 Case 2
-                    Tuy.Mat = 3
+                    Tuy.Mat = Mat_Tuy.PER
                 Case 3
-                    Tuy.Mat = 4
+                    Tuy.Mat = Mat_Tuy.Multi_Couche
                 Case 4
-                    Tuy.Mat = 5
+                    Tuy.Mat = Mat_Tuy.PVC_Chloré
             End Select
             EP1.SetError(CbMatière, "")
         Else
@@ -799,35 +799,35 @@ Partial Public Class frmReseau_EF_ECS
     Private Function libel_diametre(ByVal Diam As Double, ByVal Matiere_Tube As Integer) As String
         Dim K As Integer
         Select Case Matiere_Tube
-            Case 1
+            Case Mat_Tuy.Cuivre
                 For K = 0 To T_Cu.Øint.Count - 1
                     If Diam <= T_Cu.Øint(K) Then
                         Exit For
                     End If
                 Next
                 libel_diametre = T_Cu.Nom(K).ToString
-            Case 2
+            Case Mat_Tuy.Acier_Galvanisé
                 For K = 0 To T_AG.Øint.Count - 1
                     If Diam <= T_AG.Øint(K) Then
                         Exit For
                     End If
                 Next
                 libel_diametre = T_AG.Nom(K).ToString
-            Case 3
+            Case Mat_Tuy.PER
                 For K = 0 To T_PER.Øint.Count - 1
                     If Diam <= T_PER.Øint(K) Then
                         Exit For
                     End If
                 Next
                 libel_diametre = T_PER.Nom(K).ToString
-            Case 4
+            Case Mat_Tuy.Multi_Couche
                 For K = 0 To T_MultiC.Øint.Count - 1
                     If Diam <= T_MultiC.Øint(K) Then
                         Exit For
                     End If
                 Next
                 libel_diametre = T_MultiC.Nom(K).ToString
-            Case 5
+            Case Mat_Tuy.PVC_Chloré
                 For K = 0 To T_PVC_C.Øint.Count - 1
                     If Diam <= T_PVC_C.Øint(K) Then
                         Exit For

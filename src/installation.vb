@@ -1041,7 +1041,7 @@ Public Class Installation
         ' Material codes 4 and 5 both use the Multi_Couche table. Any other code leaves the result
         ' at 0, and a 0 diameter makes the loss formula divide by zero.
         Select Case Matiere_Tube
-            Case 1 'Objet Cuivre
+            Case Mat_Tuy.Cuivre 'Objet Cuivre
                 With New Cuivre
                     i = .Øext.Count
                     ' The scan runs from the last table entry down. It stops at the highest index
@@ -1060,7 +1060,7 @@ Public Class Installation
                     ' found in Øint selects Øext.
                     Diametre_Exterieur = .Øext(i)
                 End With
-            Case 2 'Objet AG
+            Case Mat_Tuy.Acier_Galvanisé 'Objet AG
                 With New AG
                     i = .Øext.Count
                     Do
@@ -1072,7 +1072,7 @@ Public Class Installation
                     Loop Until .Øint(i) <= Diam
                     Diametre_Exterieur = .Øext(i)
                 End With
-            Case 3 'Objet PER
+            Case Mat_Tuy.PER 'Objet PER
                 With New PER
                     i = .Øext.Count
                     Do
@@ -1084,7 +1084,7 @@ Public Class Installation
                     Loop Until .Øint(i) <= Diam
                     Diametre_Exterieur = .Øext(i)
                 End With
-            Case 4 'Objet Multi Couche 1
+            Case Mat_Tuy.Multi_Couche 'Objet Multi Couche 1
                 With New Multi_Couche
                     i = .Øext.Count
                     Do
@@ -1096,7 +1096,7 @@ Public Class Installation
                     Loop Until .Øint(i) <= Diam
                     Diametre_Exterieur = .Øext(i)
                 End With
-            Case 5 'Objet Multi Couche 2
+            Case Mat_Tuy.PVC_Chloré 'Objet Multi Couche 2
                 With New Multi_Couche
                     i = .Øext.Count
                     Do
