@@ -250,8 +250,6 @@ Partial Module code_calcul
                         If ._Tuyau(jt).Tronçon_Aval.Count <> 1 Then
                             i = jt
                             Exit Do
-                        Else
-                            jt = jt
                         End If
                     Loop
                 End If
@@ -262,8 +260,6 @@ Partial Module code_calcul
                         If ._TuyauR(jt1).Tronçon_Amont.Count <> 1 Then
                             i1 = jt1
                             Exit Do
-                        Else
-                            jt1 = jt1
                         End If
                     Loop
                 End If

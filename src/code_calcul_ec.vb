@@ -15,7 +15,7 @@ Partial Module code_calcul
 
 
         'création de la note de calcul '
-        Dim texte, texte2 As String
+        Dim texte As String
         Dim a, pdc_totale, d_int, e As Double
         Dim sw As New System.IO.StringWriter()
         Dim rtfw1 As New RtfAnsiTextWriter(sw, _

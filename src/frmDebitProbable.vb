@@ -910,8 +910,7 @@ Public Class frmDebitProbable
     ''' Callers only pass Y ≤ 15.
     ''' </summary>
     Private Function Diam_Exutoire(ByVal tot As Double) As Double
-        Dim tot1 As Double = tot
-        Select Case tot1
+        Select Case tot
             Case Is <= 2.5
                 Return 0.012
             Case Is <= 3.5
@@ -939,13 +938,11 @@ Public Class frmDebitProbable
                     Dim thefrmEdit As New Editeur.frmEdit
                     thefrmEdit.Affichage_frmEdit(Fichier_NotedeCalcul)
                 Case 2
-                    Dim chemin As String = My.Application.Info.DirectoryPath
                     Dim psi As New System.Diagnostics.ProcessStartInfo("wordpad.exe")
                     psi.WindowStyle = ProcessWindowStyle.Normal
                     psi.Arguments = """" & Fichier_NotedeCalcul & """"
                     Process.Start(psi)
                 Case 3
-                    Dim chemin As String = My.Application.Info.DirectoryPath
                     Dim psi As New System.Diagnostics.ProcessStartInfo("word.exe")
                     psi.WindowStyle = ProcessWindowStyle.Normal
                     psi.Arguments = Fichier_NotedeCalcul
@@ -971,13 +968,11 @@ Public Class frmDebitProbable
                     Dim thefrmEdit As New Editeur.frmEdit
                     thefrmEdit.Affichage_frmEdit(Fichier_NotedeCalcul)
                 Case 2
-                    Dim chemin As String = My.Application.Info.DirectoryPath
                     Dim psi As New System.Diagnostics.ProcessStartInfo("wordpad.exe")
                     psi.WindowStyle = ProcessWindowStyle.Normal
                     psi.Arguments = """" & Fichier_NotedeCalcul & """"
                     Process.Start(psi)
                 Case 3
-                    Dim chemin As String = My.Application.Info.DirectoryPath
                     Dim psi As New System.Diagnostics.ProcessStartInfo("word.exe")
                     psi.WindowStyle = ProcessWindowStyle.Normal
                     psi.Arguments = Fichier_NotedeCalcul

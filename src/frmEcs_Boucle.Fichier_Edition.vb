@@ -198,13 +198,11 @@ Partial Public Class frmEcs_Boucle
                     Dim ed As New Editeur.frmEdit
                     ed.Affichage_frmEdit(Fichier_NotedeCalcul)
                 Case 2
-                    Dim SourcePath As String = My.Application.Info.DirectoryPath
                     Dim p As System.Diagnostics.ProcessStartInfo = New System.Diagnostics.ProcessStartInfo("wordpad.exe")
                     p.WindowStyle = ProcessWindowStyle.Normal
                     p.Arguments = """" & Fichier_NotedeCalcul & """"
                     Process.Start(p)
                 Case 3
-                    Dim SourcePath As String = My.Application.Info.DirectoryPath
                     Dim p As System.Diagnostics.ProcessStartInfo = New System.Diagnostics.ProcessStartInfo("word.exe")
                     p.WindowStyle = ProcessWindowStyle.Normal
                     p.Arguments = Fichier_NotedeCalcul

@@ -127,14 +127,12 @@ Partial Public Class frmEvacEP
                         f2.Affichage_frmEdit(Fichier_NotedeCalcul)
 
                     Case 2
-                        Dim Executable_Dir = My.Application.Info.DirectoryPath
                         Dim wordpadProcessInfo = New ProcessStartInfo("wordpad.exe")
                         wordpadProcessInfo.WindowStyle = ProcessWindowStyle.Normal
                         wordpadProcessInfo.Arguments = """" & Fichier_NotedeCalcul & """"
                         System.Diagnostics.Process.Start(wordpadProcessInfo)
                     Case 3
                         'Word
-                        Dim Executable_Dir = My.Application.Info.DirectoryPath
                         Dim word As New ProcessStartInfo("word.exe")
                         word.WindowStyle = ProcessWindowStyle.Normal
                         word.Arguments = Fichier_NotedeCalcul
@@ -328,14 +326,12 @@ Partial Public Class frmEvacEP
                         f2.Affichage_frmEdit(Fichier_NotedeCalcul)
 
                     Case 2
-                        Dim Executable_Dir = My.Application.Info.DirectoryPath
                         Dim wordpadProcessInfo = New ProcessStartInfo("wordpad.exe")
                         wordpadProcessInfo.WindowStyle = ProcessWindowStyle.Normal
                         wordpadProcessInfo.Arguments = """" & Fichier_NotedeCalcul & """"
                         System.Diagnostics.Process.Start(wordpadProcessInfo)
                     Case 3
                         'Word
-                        Dim Executable_Dir = My.Application.Info.DirectoryPath
                         Dim word As New ProcessStartInfo("word.exe")
                         word.WindowStyle = ProcessWindowStyle.Normal
                         word.Arguments = Fichier_NotedeCalcul
@@ -513,14 +509,12 @@ Partial Public Class frmEvacEP
                         f2.Affichage_frmEdit(Fichier_NotedeCalcul)
 
                     Case 2
-                        Dim Executable_Dir = My.Application.Info.DirectoryPath
                         Dim wordpadProcessInfo = New ProcessStartInfo("wordpad.exe")
                         wordpadProcessInfo.WindowStyle = ProcessWindowStyle.Normal
                         wordpadProcessInfo.Arguments = """" & Fichier_NotedeCalcul & """"
                         System.Diagnostics.Process.Start(wordpadProcessInfo)
                     Case 3
                         'Word
-                        Dim Executable_Dir = My.Application.Info.DirectoryPath
                         Dim word As New ProcessStartInfo("word.exe")
                         word.WindowStyle = ProcessWindowStyle.Normal
                         word.Arguments = Fichier_NotedeCalcul
