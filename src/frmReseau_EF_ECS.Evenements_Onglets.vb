@@ -3,7 +3,7 @@
 Imports System.Math
 Imports System.Type
 Imports System.Drawing.Bitmap
-Imports ToRtf
+Imports To_Rtf
 Imports System.Environment
 Imports System.Windows.Forms.VisualStyles.VisualStyleElement
 
