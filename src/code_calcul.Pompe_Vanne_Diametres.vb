@@ -412,19 +412,19 @@ Partial Module code_calcul
     ''' <summary>
     ''' Remplace les espaces, les / et les : par des _ dans une chaîne de caractère
     ''' </summary>
-    ''' <param name="Toto">chaine</param>
+    ''' <param name="Chaine">chaine</param>
     ''' <returns>chaine sans espaces</returns>
-    Private Function Mise_en_Forme(ByVal Toto As String) As String
+    Private Function Mise_en_Forme(ByVal Chaine As String) As String
 
-        Dim tata As String
+        Dim Resultat As String
 
         ' Each of the three characters becomes "_", so the order of the replacements does not
         ' change the result. Example: "A/B C:D" becomes "A_B_C_D".
-        tata = Replace(Toto, "/", "_")
-        Toto = Replace(tata, " ", "_")
-        tata = Replace(Toto, ":", "_")
+        Resultat = Replace(Chaine, "/", "_")
+        Chaine = Replace(Resultat, " ", "_")
+        Resultat = Replace(Chaine, ":", "_")
 
-        Return tata
+        Return Resultat
 
     End Function
 

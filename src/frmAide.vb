@@ -2,7 +2,7 @@ Imports System.IO
 
 Public Class frmAide
 
-    Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAide_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         setupBrowser2()
     End Sub
 

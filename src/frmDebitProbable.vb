@@ -486,12 +486,12 @@ Public Class frmDebitProbable
     ''' is first converted to String in the current culture. For example, a stamp laid out as
     ''' dd/MM/yyyy HH:mm:ss becomes dd_MM_yyyy_HH_mm_ss.
     ''' </summary>
-    Private Function Mise_en_Forme(ByVal Toto As String) As String
-        Dim toto1 As String
-        toto1 = Replace(Toto, "/", "_")
-        Toto = Replace(toto1, " ", "_")
-        toto1 = Replace(Toto, ":", "_")
-        Return toto1
+    Private Function Mise_en_Forme(ByVal Chaine As String) As String
+        Dim Resultat As String
+        Resultat = Replace(Chaine, "/", "_")
+        Chaine = Replace(Resultat, " ", "_")
+        Resultat = Replace(Chaine, ":", "_")
+        Return Resultat
     End Function
 
     Private Sub BtnCalculEC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCalculEC.Click

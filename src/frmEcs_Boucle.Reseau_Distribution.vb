@@ -488,7 +488,7 @@ Partial Public Class frmEcs_Boucle
     ''' Only the shared-data and sizing-criteria tabs are read when leaving them; network sections
     ''' are saved only through the previous and next buttons.
     ''' </summary>
-    Private Sub TabControl1_Deselecting(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TabControlCancelEventArgs) Handles Tc1.Deselecting
+    Private Sub Tc1_Deselecting(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TabControlCancelEventArgs) Handles Tc1.Deselecting
         Dim Verif As Boolean = True
 
         Select Case e.TabPageIndex

@@ -189,7 +189,7 @@ Public Class frmMenu
     ''' <param name="sender">object llibre dans le framework</param>
     ''' <param name="e">Paramètres événmentiels selon le framework</param>
     ''' <remarks></remarks>
-    Private Sub BtnApropos1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnApropos.Click
+    Private Sub BtnApropos_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnApropos.Click
         ' Each click opens a new, independent instance of the form; earlier ones stay open.
         Dim A As New frmSplash()
         A.Show()

@@ -311,7 +311,7 @@ Partial Public Class frmReseau_EF_ECS
     ''' Validates and saves the tab being left. A failed read sends the user back by reselecting
     ''' that tab. Case 1 saves nothing here, because sections are saved by the section +/- buttons.
     ''' </summary>
-    Private Sub TabControl1_Deselecting(sender As Object, e As TabControlCancelEventArgs) Handles Tc1.Deselecting
+    Private Sub Tc1_Deselecting(sender As Object, e As TabControlCancelEventArgs) Handles Tc1.Deselecting
         Dim verif As Boolean = True
 
         Select Case e.TabPageIndex
