@@ -153,40 +153,40 @@ Module General
     ''' </summary>
     Public Sub Lecture_fichier_Ini(ByVal filename As String, ByRef Verif As Boolean)
         Dim paramFile As System.IO.StreamReader = Nothing
-        Dim tt As String
-        Dim tl(20) As String
+        Dim Ligne As String
+        Dim Mots(20) As String
         Verif = True
         Try
             paramFile = System.IO.File.OpenText(filename)
-            tt = paramFile.ReadLine()                       ' lecture de la première ligne (commentaire)
-            tt = paramFile.ReadLine()                       ' lecture de la ligne vide
-            tt = paramFile.ReadLine()                       ' lecture de la ligne suivante (commentaire)
+            Ligne = paramFile.ReadLine()                       ' lecture de la première ligne (commentaire)
+            Ligne = paramFile.ReadLine()                       ' lecture de la ligne vide
+            Ligne = paramFile.ReadLine()                       ' lecture de la ligne suivante (commentaire)
             ' Redacteur and Chantier are taken as raw lines, like the two paths below.
-            Aff.Redacteur = tt
-            tt = paramFile.ReadLine()
-            Aff.Chantier = tt
-            tt = paramFile.ReadLine()
+            Aff.Redacteur = Ligne
+            Ligne = paramFile.ReadLine()
+            Aff.Chantier = Ligne
+            Ligne = paramFile.ReadLine()
             ' Both paths are taken as raw lines: not lowercased, not split, and they may contain
             ' spaces.
-            Aff.msgResult = tt
-            tt = paramFile.ReadLine()
-            Aff.msgData = tt
-            tt = paramFile.ReadLine()
-            Call LectureGen(tt, tl)
-            Aff.i_result = CInt(tl(1))
-            Aff.i_data = CInt(tl(2))
-            tt = paramFile.ReadLine()
-            Call LectureGen(tt, tl)
-            Aff.Editeur = CInt(tl(1))
-            tt = paramFile.ReadLine()               ' Lecture de la ligne vide
-            tt = paramFile.ReadLine()                       ' lecture de la ligne suivante (commentaire)
+            Aff.msgResult = Ligne
+            Ligne = paramFile.ReadLine()
+            Aff.msgData = Ligne
+            Ligne = paramFile.ReadLine()
+            Call LectureGen(Ligne, Mots)
+            Aff.i_result = CInt(Mots(1))
+            Aff.i_data = CInt(Mots(2))
+            Ligne = paramFile.ReadLine()
+            Call LectureGen(Ligne, Mots)
+            Aff.Editeur = CInt(Mots(1))
+            Ligne = paramFile.ReadLine()               ' Lecture de la ligne vide
+            Ligne = paramFile.ReadLine()                       ' lecture de la ligne suivante (commentaire)
             ' LectureGen turns '.' into ',' before CDbl, which converts using the current culture.
-            Call LectureGen(tt, tl)
-            Reseau.Pr_ES = CDbl(tl(1))
-            Reseau.Ycoef = CDbl(tl(2))
-            Reseau.ΔT_ECS = CDbl(tl(3))
-            Reseau.HMVC = CDbl(tl(4))
-            Reseau.HMVrd = CDbl(tl(5))
+            Call LectureGen(Ligne, Mots)
+            Reseau.Pr_ES = CDbl(Mots(1))
+            Reseau.Ycoef = CDbl(Mots(2))
+            Reseau.ΔT_ECS = CDbl(Mots(3))
+            Reseau.HMVC = CDbl(Mots(4))
+            Reseau.HMVrd = CDbl(Mots(5))
 
         Catch ex As Exception
             MsgBox("Erreur lors de la lecture du fichier: " & Environment.NewLine &
@@ -194,7 +194,7 @@ Module General
             Verif = False
 
         Finally
-            tl = Nothing
+            Mots = Nothing
             If Not (paramFile Is Nothing) Then
                 paramFile.Close()
             End If
@@ -203,42 +203,42 @@ Module General
     End Sub
 
     ''' <summary>
-    ''' Splits a line on runs of spaces into titi(1), titi(2)..., lowercased, with the first '.' of
+    ''' Splits a line on runs of spaces into Mots(1), Mots(2)..., lowercased, with the first '.' of
     ''' each token turned into ','. At most 15 tokens fit in tb, and a 16th raises
     ''' IndexOutOfRangeException. Slots past the last token keep whatever a previous call left in
     ''' the same array.
     ''' </summary>
-    Private Sub LectureGen(ByVal toto As String, ByRef titi() As String)
+    Private Sub LectureGen(ByVal Chaine As String, ByRef Mots() As String)
         Dim tb(15) As Integer
         Dim v2 As String
-        toto = LCase(toto)
-        toto = Trim(toto)                                           '  elimination des espaces en debut et en fin de ligne
-        titi(1) = Left(toto, 1)
-        Dim ivar As Integer = Len(toto)
+        Chaine = LCase(Chaine)
+        Chaine = Trim(Chaine)                                           '  elimination des espaces en debut et en fin de ligne
+        Mots(1) = Left(Chaine, 1)
+        Dim ivar As Integer = Len(Chaine)
         Dim i As Integer = 0
         tb(1) = 1
         Dim p As Integer
-        titi(1) = toto
+        Mots(1) = Chaine
         Do
             i = i + 1
             ' tb(i) = 0 (no space left) marks the last token and ends the loop.
-            p = InStr(1, titi(i), " ", CompareMethod.Binary)           ' première position du séparateur d'espace (voir en parallele la procedure LectureChaine)
+            p = InStr(1, Mots(i), " ", CompareMethod.Binary)           ' première position du séparateur d'espace (voir en parallele la procedure LectureChaine)
             tb(i) = p
-            v2 = titi(i)
+            v2 = Mots(i)
             If (p <> 0) Then
-                titi(i) = Left(v2, p - 1)
+                Mots(i) = Left(v2, p - 1)
                 ' ivar holds the length of the remainder being split, so Right takes everything
                 ' after the space.
-                titi(i + 1) = Right(v2, ivar - p)
-                titi(i + 1) = Trim(titi(i + 1))              ' elimination des espaces avant le premier caractere
-                ivar = Len(titi(i + 1))
+                Mots(i + 1) = Right(v2, ivar - p)
+                Mots(i + 1) = Trim(Mots(i + 1))              ' elimination des espaces avant le premier caractere
+                ivar = Len(Mots(i + 1))
             End If
         Loop While tb(i) <> 0
         Dim Toti As Integer = i
         ivar = 0
         Do While ivar <= Toti
-            p = InStr(1, titi(ivar), ".", CompareMethod.Binary)
-            If p <> 0 Then Mid(titi(ivar), p) = ","
+            p = InStr(1, Mots(ivar), ".", CompareMethod.Binary)
+            If p <> 0 Then Mid(Mots(ivar), p) = ","
             ivar = ivar + 1
         Loop
         tb = Nothing
@@ -248,11 +248,11 @@ Module General
     ''' spaces also lets Lecture_chaine read the name back as a single token.
     ''' </summary>
     Public Function Mise_en_Forme_date(ByVal Toto As String) As String
-        Dim titi As String
-        titi = Replace(Toto, "/", "_")
-        Toto = Replace(titi, " ", "_")
-        titi = Replace(Toto, ":", "_")
-        Return titi       'Mise_en_Forme_date
+        Dim Mots As String
+        Mots = Replace(Toto, "/", "_")
+        Toto = Replace(Mots, " ", "_")
+        Mots = Replace(Toto, ":", "_")
+        Return Mots       'Mise_en_Forme_date
     End Function
     ''' <summary>
     ''' Same mapping as the three-argument overload. With entier True, both '.' and ',' are
@@ -416,8 +416,8 @@ Module General
     ''' value used when saving, or the index lines are read in the wrong order.
     ''' </summary>
     Public Sub DeSerializeData(ByVal i As Integer, ByVal Racine As String, ByRef Verif As Boolean)
-        Dim tt As String
-        Dim tl(20) As String
+        Dim Ligne As String
+        Dim Mots(20) As String
 
         Dim a_data As String = String.Empty
         Dim a_exutoire As String = String.Empty
@@ -426,20 +426,20 @@ Module General
         Dim Fich As System.IO.StreamReader = Nothing
         Try
             Fich = System.IO.File.OpenText(Aff.FileName)
-            tt = Fich.ReadLine()                       ' lecture de la première ligne (commentaire)
-            tt = Fich.ReadLine()                       ' Lecture de la ligne suivante
+            Ligne = Fich.ReadLine()                       ' lecture de la première ligne (commentaire)
+            Ligne = Fich.ReadLine()                       ' Lecture de la ligne suivante
             ' Lecture_chaine lowercases the name. The file still opens because Windows file names
             ' are case-insensitive.
-            Call Lecture_chaine(tt, tl)
-            a_data = tl(1)
+            Call Lecture_chaine(Ligne, Mots)
+            a_data = Mots(1)
             If (i = 1) Then
-                tt = Fich.ReadLine()                       ' Lecture de la ligne suivante
-                Call Lecture_chaine(tt, tl)
-                a_exutoire = tl(1)
+                Ligne = Fich.ReadLine()                       ' Lecture de la ligne suivante
+                Call Lecture_chaine(Ligne, Mots)
+                a_exutoire = Mots(1)
             End If
-            tt = Fich.ReadLine()                       ' Lecture de la ligne suivante
-            Call Lecture_chaine(tt, tl)
-            a_aff = tl(1)
+            Ligne = Fich.ReadLine()                       ' Lecture de la ligne suivante
+            Call Lecture_chaine(Ligne, Mots)
+            a_aff = Mots(1)
 
         Catch ex As Exception
             System.Windows.Forms.MessageBox.Show("Le fichier de sauvegarde ne peut être lu." +
@@ -527,50 +527,50 @@ Module General
 
     End Sub
     ''' <summary>
-    ''' Like LectureGen but accepts up to 20 tokens, since a 21st would write past titi. A ' starts
-    ''' a comment: a line beginning with ' leaves titi(1) = "'" and the other slots unchanged, and
+    ''' Like LectureGen but accepts up to 20 tokens, since a 21st would write past Mots. A ' starts
+    ''' a comment: a line beginning with ' leaves Mots(1) = "'" and the other slots unchanged, and
     ''' text after a later ' is dropped.
     ''' </summary>
-    Private Sub Lecture_chaine(ByVal toto As String, ByRef titi() As String)
+    Private Sub Lecture_chaine(ByVal Chaine As String, ByRef Mots() As String)
         Dim tb(20) As Integer
         Dim v2 As String
         Dim ivar, jvar As Integer
 
-        toto = LCase(toto)
-        toto = Trim(toto)                                           '  elimination des espaces en debut et en fin de ligne
-        titi(1) = Left(toto, 1)
+        Chaine = LCase(Chaine)
+        Chaine = Trim(Chaine)                                           '  elimination des espaces en debut et en fin de ligne
+        Mots(1) = Left(Chaine, 1)
 
-        If (titi(1) = "'") Then Exit Sub              ' si commentaire declare par une ' en début de ligne; on n'analyse pas le reste de la ligne !!
+        If (Mots(1) = "'") Then Exit Sub              ' si commentaire declare par une ' en début de ligne; on n'analyse pas le reste de la ligne !!
 
-        jvar = InStr(1, toto, "'")
+        jvar = InStr(1, Chaine, "'")
         If jvar <> 0 Then
-            toto = Left(toto, jvar - 1)
-            toto = Trim(toto)
+            Chaine = Left(Chaine, jvar - 1)
+            Chaine = Trim(Chaine)
         End If
-        ivar = Len(toto)
+        ivar = Len(Chaine)
         Dim i As Integer = 0
 
         tb(1) = 1
         Dim p As Integer
-        titi(1) = toto
+        Mots(1) = Chaine
         Do
             i = i + 1
-            p = InStr(1, titi(i), " ")           ' première position du séparateur d'espace
+            p = InStr(1, Mots(i), " ")           ' première position du séparateur d'espace
             tb(i) = p
-            v2 = titi(i)
+            v2 = Mots(i)
             If (p <> 0) Then
-                titi(i) = Left(v2, p - 1)
-                titi(i + 1) = Right(v2, ivar - p)
-                titi(i + 1) = Trim(titi(i + 1))              ' elimination des espaces avant le premier caractere
-                ivar = Len(titi(i + 1))
+                Mots(i) = Left(v2, p - 1)
+                Mots(i + 1) = Right(v2, ivar - p)
+                Mots(i + 1) = Trim(Mots(i + 1))              ' elimination des espaces avant le premier caractere
+                ivar = Len(Mots(i + 1))
             End If
         Loop While tb(i) <> 0
         Dim Toti As Integer = i
 
         ivar = 0
         Do While ivar <= Toti
-            p = InStr(1, titi(ivar), ".")
-            If p <> 0 Then Mid(titi(ivar), p) = ","
+            p = InStr(1, Mots(ivar), ".")
+            If p <> 0 Then Mid(Mots(ivar), p) = ","
             ivar = ivar + 1
         Loop
         tb = Nothing

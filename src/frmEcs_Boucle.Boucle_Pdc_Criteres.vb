@@ -881,28 +881,28 @@ Partial Public Class frmEcs_Boucle
     ''' <summary>
     ''' Procédure de lecture d'une chaine de caractèrs 
     ''' </summary>
-    ''' <param name="toto">chaine à lire</param>
+    ''' <param name="Chaine">chaine à lire</param>
     ''' <param name="Racine">première partie de la chaine (après lecture du / dernier)</param>
-    ''' <remarks>toto est la partie non lue et Racine, la partie lue de la chaine de caractère sans le /</remarks>
-    Private Sub Lecture_chaine(ByRef toto As String, ByRef Racine As String)
+    ''' <remarks>Chaine est la partie non lue et Racine, la partie lue de la chaine de caractère sans le /</remarks>
+    Private Sub Lecture_chaine(ByRef Chaine As String, ByRef Racine As String)
         Try
             Dim L1, L2, L3 As Integer
-            Dim tutu As String = String.Empty
+            Dim Chemin As String = String.Empty
             'suppression des espaces
-            toto = Trim(toto)
+            Chaine = Trim(Chaine)
             'lecture de la taille de la chaine
-            L1 = Len(toto)
+            L1 = Len(Chaine)
             L2 = L1
             'recherche de la position du dernier \ (ou /, sous Mono) dans la chaine
-            L3 = Math.Max(InStrRev(toto, "\", -1, CompareMethod.Binary), InStrRev(toto, "/", -1, CompareMethod.Binary))
+            L3 = Math.Max(InStrRev(Chaine, "\", -1, CompareMethod.Binary), InStrRev(Chaine, "/", -1, CompareMethod.Binary))
             'calcul de la longueur de la chaine restant à lire sans le \
             L1 = L1 - L3
-            tutu = toto
+            Chemin = Chaine
             L2 = L2 - L1
             'récupération des caractères après le dernier "\"
-            toto = Microsoft.VisualBasic.Right(toto, L1)
+            Chaine = Microsoft.VisualBasic.Right(Chaine, L1)
             'récupération de la racine jusqu'au dernier "\" inclus
-            Racine = Microsoft.VisualBasic.Left(tutu, L2)
+            Racine = Microsoft.VisualBasic.Left(Chemin, L2)
         Catch ex As Exception
         End Try
     End Sub

@@ -718,21 +718,21 @@ Partial Public Class frmReseau_EF_ECS
                         Exutoires.Clear()
                         Variables_generales()
                         Aff.FileName = OpenFileDialog1.FileName
-                        Dim tt As String = Aff.FileName
+                        Dim ChaineFichier As String = Aff.FileName
                         Dim Racine As String = String.Empty
-                        ' After this call, tt holds only the file name and Racine holds the folder
+                        ' After this call, ChaineFichier holds only the file name and Racine holds the folder
                         ' with its trailing backslash.
-                        Lecture_chaine(tt, Racine)
+                        Lecture_chaine(ChaineFichier, Racine)
                         DeSerializeData(1, Racine, Verif)
 
                         If Verif Then
                             Select Case Reseau.Modele_Calcul
                                 Case EF_ECS.Modele_de_Calcul.EauFroide
-                                    ' The title shows the file name only, because tt was shortened
+                                    ' The title shows the file name only, because ChaineFichier was shortened
                                     ' above.
-                                    Me.Text = "Dimensionnement réseau eau froide sanitaire : " & tt
+                                    Me.Text = "Dimensionnement réseau eau froide sanitaire : " & ChaineFichier
                                 Case EF_ECS.Modele_de_Calcul.EauChaude
-                                    Me.Text = "Dimensionnement réseau eau chaude sanitaire : " & tt
+                                    Me.Text = "Dimensionnement réseau eau chaude sanitaire : " & ChaineFichier
                             End Select
 
                             LblExut.Text = "1"
@@ -753,27 +753,27 @@ Partial Public Class frmReseau_EF_ECS
     End Sub
 
     ''' <summary>
-    ''' Splits a path at the last backslash, or slash as Mono returns. For "C:\p\a.txt", toto becomes
-    ''' "a.txt" and Racine becomes "C:\p\". Without a separator, toto is unchanged and Racine is empty.
+    ''' Splits a path at the last backslash, or slash as Mono returns. For "C:\p\a.txt", Chaine becomes
+    ''' "a.txt" and Racine becomes "C:\p\". Without a separator, Chaine is unchanged and Racine is empty.
     ''' </summary>
-    Private Sub Lecture_chaine(ByRef toto As String, ByRef Racine As String)
+    Private Sub Lecture_chaine(ByRef Chaine As String, ByRef Racine As String)
         Try
             Dim longue_File As Integer
             Dim longue_Chaine As Integer
             Dim iposit As Integer
-            Dim xx As String = String.Empty
+            Dim Chemin As String = String.Empty
             Dim longue_Petit As Integer
-            toto = Trim(toto)
-            longue_File = Len(toto)
+            Chaine = Trim(Chaine)
+            longue_File = Len(Chaine)
             longue_Chaine = longue_File
-            iposit = Math.Max(InStrRev(toto, "\"), InStrRev(toto, "/"))
+            iposit = Math.Max(InStrRev(Chaine, "\"), InStrRev(Chaine, "/"))
             longue_Petit = longue_File - iposit
-            xx = toto
+            Chemin = Chaine
             longue_Chaine -= longue_Petit
-            toto = Microsoft.VisualBasic.Right(toto, longue_Petit)
-            Racine = Microsoft.VisualBasic.Strings.Left(xx, longue_Chaine)
+            Chaine = Microsoft.VisualBasic.Right(Chaine, longue_Petit)
+            Racine = Microsoft.VisualBasic.Strings.Left(Chemin, longue_Chaine)
         Catch ex As Exception
-            MessageBox.Show("Erreur lors de la lecture du la chaine " & toto.ToString & Environment.NewLine & ex.Message & ex.StackTrace, "Module Lecture_Chaine", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
+            MessageBox.Show("Erreur lors de la lecture du la chaine " & Chaine.ToString & Environment.NewLine & ex.Message & ex.StackTrace, "Module Lecture_Chaine", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
         End Try
     End Sub
 
