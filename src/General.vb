@@ -137,8 +137,8 @@ Module General
         With Aff
             ' Paths are built from the current working directory, not the executable's folder, and
             ' have no trailing backslash.
-            .msgData = System.IO.Directory.GetCurrentDirectory().ToString & "\data"
-            .msgResult = System.IO.Directory.GetCurrentDirectory().ToString() & "\Note_de_calcul"      ' répertoire de sauvegarde des résultats
+            .msgData = System.IO.Directory.GetCurrentDirectory() & "\data"
+            .msgResult = System.IO.Directory.GetCurrentDirectory() & "\Note_de_calcul"      ' répertoire de sauvegarde des résultats
             .i_data = 1                        ' numéro du dernier fichier de sauvegarde des données
             .i_result = 1                      ' numéro du dernier fichier de sauvegarde des resultats
             .Redacteur = "GalvoVel_Ingenierie"

@@ -454,7 +454,7 @@ Partial Module code_calcul
 
             RT.DeclareCell(1500, RtfAnsiTextWriter.Color.BLACK, RtfAnsiTextWriter.VerticalAlign.NONE, 10, 10, 10, 10)
             RT.BeginCell(True)
-            RT.WriteString(libel_diametre_PVC(Diam_Col(0)).ToString)
+            RT.WriteString(libel_diametre_PVC(Diam_Col(0)))
             RT.EndCell()
             RT.EndRow()
 
@@ -490,7 +490,7 @@ Partial Module code_calcul
 
                 RT.DeclareCell(1500, RtfAnsiTextWriter.Color.BLACK, RtfAnsiTextWriter.VerticalAlign.NONE, 10, 10, 10, 10)
                 RT.BeginCell(True)
-                RT.WriteString(libel_diametre_PVC(Diam_Col(k)).ToString)
+                RT.WriteString(libel_diametre_PVC(Diam_Col(k)))
                 RT.EndCell()
                 RT.EndRow()
             Next
@@ -656,7 +656,7 @@ Partial Module code_calcul
         ' Au-delà du plus grand tube, aucun tube ne convient
         If k = T_PVC.Nom.Count Then Return "> " & T_PVC.Nom(k - 1)
 
-        libel_diametre_PVC = T_PVC.Nom(k).ToString
+        libel_diametre_PVC = T_PVC.Nom(k)
 
     End Function
 

@@ -558,7 +558,7 @@ Partial Module code_calcul
                 For i = 0 To T_Cu.Øint.Count() - 1
                     If Diam <= T_Cu.Øint(i) Then Exit For
                 Next
-                libel = T_Cu.Nom(i).ToString()
+                libel = T_Cu.Nom(i)
 
 
             Case Mat_Tuy.Acier_Galvanisé
@@ -567,7 +567,7 @@ Partial Module code_calcul
                 For i = 0 To T_AG.Øint.Count() - 1
                     If Diam <= T_AG.Øint(i) Then Exit For
                 Next
-                libel = T_AG.Nom(i).ToString()
+                libel = T_AG.Nom(i)
 
             Case Mat_Tuy.PER
 
@@ -575,7 +575,7 @@ Partial Module code_calcul
                 For i = 0 To T_PER.Øint.Count() - 1
                     If Diam <= T_PER.Øint(i) Then Exit For
                 Next
-                libel = T_PER.Nom(i).ToString()
+                libel = T_PER.Nom(i)
 
 
             Case Mat_Tuy.Multi_Couche
@@ -584,7 +584,7 @@ Partial Module code_calcul
                 For i = 0 To T_MultiC.Øint.Count() - 1
                     If Diam <= T_MultiC.Øint(i) Then Exit For
                 Next
-                libel = T_MultiC.Nom(i).ToString()
+                libel = T_MultiC.Nom(i)
 
 
             Case Mat_Tuy.PVC_Chloré 'PVC Collé
@@ -593,7 +593,7 @@ Partial Module code_calcul
                 For i = 0 To T_PVC_C.Øint.Count() - 1
                     If Diam <= T_PVC_C.Øint(i) Then Exit For
                 Next
-                libel = T_PVC_C.Nom(i).ToString()
+                libel = T_PVC_C.Nom(i)
 
         End Select
 

@@ -63,7 +63,7 @@ Public Class frmAide
 
         ' The path is built from the current working directory, not the executable folder, so it
         ' depends on where the process was started.
-        Dim fi As New FileInfo(Directory.GetCurrentDirectory().ToString & "\Aide\" & Titre)
+        Dim fi As New FileInfo(Directory.GetCurrentDirectory() & "\Aide\" & Titre)
         DisplayHTMLDoc(fi.FullName)
 
     End Sub

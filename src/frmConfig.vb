@@ -27,7 +27,7 @@ Public Class frmConfig
 
         Try
             'Lecture du fichier de configuration:
-            filename = Directory.GetCurrentDirectory().ToString & "\cfg_EF_ECS.ini"
+            filename = Directory.GetCurrentDirectory() & "\cfg_EF_ECS.ini"
             ' The file is looked up in the current working directory, so starting the program from
             ' another folder reads a different file.
             Call Lecture_fichier_Ini(filename, Verif)
@@ -36,10 +36,10 @@ Public Class frmConfig
             If Verif = False Then Exit Sub
 
             'Modification du nom du répertoire par défaut
-            If Aff.i_data = 1 Then Aff.msgData = Directory.GetCurrentDirectory().ToString + "\data"
+            If Aff.i_data = 1 Then Aff.msgData = Directory.GetCurrentDirectory() + "\data"
             ' A default folder is recomputed at each load, so it follows the working directory
             ' rather than the path stored in the file.
-            If Aff.i_result = 1 Then Aff.msgResult = Directory.GetCurrentDirectory().ToString + "\Note_de_calcul"
+            If Aff.i_result = 1 Then Aff.msgResult = Directory.GetCurrentDirectory() + "\Note_de_calcul"
 
             'Affichage
             Call Affichage()
@@ -96,7 +96,7 @@ Public Class frmConfig
 
         Try
             'Lecture du nom du fichier de configuration:
-            filename = Directory.GetCurrentDirectory().ToString & "\cfg_EF_ECS.ini"
+            filename = Directory.GetCurrentDirectory() & "\cfg_EF_ECS.ini"
             ' Lecture runs first so the file is written from the values on screen, and nothing is
             ' written when a numeric field is invalid.
             Call Lecture(Verif)
@@ -141,7 +141,7 @@ Public Class frmConfig
             ' The default folder is rebuilt from the working directory rather than read from
             ' LblData, because the label then holds only the working directory without the "\data"
             ' part.
-            Aff.msgData = Directory.GetCurrentDirectory().ToString + "\data"
+            Aff.msgData = Directory.GetCurrentDirectory() + "\data"
             ' i_data and i_result use 1 for the default folder and 2 for a custom one. Affichage
             ' and frmConfig_Load test only for 1.
             Aff.i_data = 1
@@ -151,7 +151,7 @@ Public Class frmConfig
         End If
 
         If RbtnResultDefaut.Checked = True Then
-            Aff.msgResult = Directory.GetCurrentDirectory().ToString + "\Note_de_calcul"
+            Aff.msgResult = Directory.GetCurrentDirectory() + "\Note_de_calcul"
             Aff.i_result = 1
         Else
             Aff.msgResult = LblResult.Text
@@ -448,7 +448,7 @@ Public Class frmConfig
             BtnResultModif.Enabled = False
             ' Only the working directory is shown here; Lecture adds "\Note_de_calcul" itself when
             ' this option is read.
-            LblResult.Text = Directory.GetCurrentDirectory().ToString
+            LblResult.Text = Directory.GetCurrentDirectory()
         End If
 
     End Sub
@@ -473,7 +473,7 @@ Public Class frmConfig
             BtnDataModif.Enabled = False
             ' Only the working directory is shown here; Lecture adds "\data" itself when this
             ' option is read.
-            LblData.Text = Directory.GetCurrentDirectory().ToString
+            LblData.Text = Directory.GetCurrentDirectory()
         End If
 
     End Sub

@@ -727,7 +727,7 @@ Partial Public Class frmEvacEP
                 .Item(2, 0).Value = (Diam_col(0) * 1000).ToString("#,##0")
                 .Item(3, 0).Value = V_col(0).ToString("#,##0.0")
                 ' Diam_col is in metres, as libel_diametre_PVC expects, and shown in millimetres.
-                .Item(4, 0).Value = code_calcul.libel_diametre_PVC(Diam_col(0)).ToString
+                .Item(4, 0).Value = code_calcul.libel_diametre_PVC(Diam_col(0))
 
             End With
         Else
@@ -758,7 +758,7 @@ Partial Public Class frmEvacEP
                     .Item(1, i).Value = debit.ToString("#,##0.0")
                     .Item(2, i).Value = (Diam_col(i + 1) * 1000).ToString("#,##0")
                     .Item(3, i).Value = V_col(i + 1).ToString("#,##0.0")
-                    .Item(4, i).Value = code_calcul.libel_diametre_PVC(Diam_col(i + 1)).ToString
+                    .Item(4, i).Value = code_calcul.libel_diametre_PVC(Diam_col(i + 1))
                 Next i
             End With
         End If

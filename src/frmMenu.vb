@@ -46,33 +46,33 @@ Public Class frmMenu
             ' the default configuration is reapplied.
             Dim AffichMessErr As Boolean = True
             'Vérification de la présence des répertoires necessaires au fonctionnement du logiciel
-            If Not My.Computer.FileSystem.DirectoryExists(Directory.GetCurrentDirectory().ToString & "\data") Then
+            If Not My.Computer.FileSystem.DirectoryExists(Directory.GetCurrentDirectory() & "\data") Then
                 ' Paths are built from the current working directory, not the executable folder,
                 ' so starting the program from another directory creates these folders there.
-                My.Computer.FileSystem.CreateDirectory(Directory.GetCurrentDirectory().ToString & "\data")
+                My.Computer.FileSystem.CreateDirectory(Directory.GetCurrentDirectory() & "\data")
             End If
-            If Not My.Computer.FileSystem.DirectoryExists(Directory.GetCurrentDirectory().ToString & "\Note_de_calcul") Then
-                My.Computer.FileSystem.CreateDirectory(Directory.GetCurrentDirectory().ToString & "\Note_de_calcul")
+            If Not My.Computer.FileSystem.DirectoryExists(Directory.GetCurrentDirectory() & "\Note_de_calcul") Then
+                My.Computer.FileSystem.CreateDirectory(Directory.GetCurrentDirectory() & "\Note_de_calcul")
             End If
 
             'test s'il faut créer le répertoire de l'aide
-            If Not My.Computer.FileSystem.DirectoryExists(Directory.GetCurrentDirectory().ToString & "\Aide") Then 'desarchivage du fichier Aide
+            If Not My.Computer.FileSystem.DirectoryExists(Directory.GetCurrentDirectory() & "\Aide") Then 'desarchivage du fichier Aide
                 ' Extraction errors are caught here so a missing or damaged Aide.zip only warns
                 ' and does not stop loading of the configuration.
                 Try
-                    Dim aide As String = Directory.GetCurrentDirectory().ToString() & "\Aide.zip"
+                    Dim aide As String = Directory.GetCurrentDirectory() & "\Aide.zip"
                     ' The folder is created before extraction and removed again if extraction
                     ' fails, so a later start retries the extraction.
-                    My.Computer.FileSystem.CreateDirectory(Directory.GetCurrentDirectory().ToString & "\Aide")
-                    Dim direct As String = Directory.GetCurrentDirectory().ToString() & "\Aide"
+                    My.Computer.FileSystem.CreateDirectory(Directory.GetCurrentDirectory() & "\Aide")
+                    Dim direct As String = Directory.GetCurrentDirectory() & "\Aide"
                     ' Aide.zip is expected next to the other working folders in the current
                     ' directory; this call throws if the archive is missing or if an extracted
                     ' file already exists.
                     System.IO.Compression.ZipFile.ExtractToDirectory(aide, direct)
                 Catch ex As Exception
                     Try
-                        If My.Computer.FileSystem.DirectoryExists(Directory.GetCurrentDirectory().ToString & "\Aide") Then
-                            My.Computer.FileSystem.DeleteDirectory(Directory.GetCurrentDirectory().ToString & "\Aide", FileIO.DeleteDirectoryOption.DeleteAllContents)
+                        If My.Computer.FileSystem.DirectoryExists(Directory.GetCurrentDirectory() & "\Aide") Then
+                            My.Computer.FileSystem.DeleteDirectory(Directory.GetCurrentDirectory() & "\Aide", FileIO.DeleteDirectoryOption.DeleteAllContents)
                         End If
                     Catch
                     End Try
@@ -82,7 +82,7 @@ Public Class frmMenu
             End If
 
             'Chargement du fichier de configue
-            NomFichier = Directory.GetCurrentDirectory().ToString & "\cfg_EF_ECS.ini"
+            NomFichier = Directory.GetCurrentDirectory() & "\cfg_EF_ECS.ini"
 
             'Vérifier si le fichier de configuration existe
             If Not File.Exists(NomFichier) Then

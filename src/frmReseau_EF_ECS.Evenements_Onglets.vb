@@ -805,35 +805,35 @@ Partial Public Class frmReseau_EF_ECS
                         Exit For
                     End If
                 Next
-                libel_diametre = T_Cu.Nom(K).ToString
+                libel_diametre = T_Cu.Nom(K)
             Case Mat_Tuy.Acier_Galvanisé
                 For K = 0 To T_AG.Øint.Count - 1
                     If Diam <= T_AG.Øint(K) Then
                         Exit For
                     End If
                 Next
-                libel_diametre = T_AG.Nom(K).ToString
+                libel_diametre = T_AG.Nom(K)
             Case Mat_Tuy.PER
                 For K = 0 To T_PER.Øint.Count - 1
                     If Diam <= T_PER.Øint(K) Then
                         Exit For
                     End If
                 Next
-                libel_diametre = T_PER.Nom(K).ToString
+                libel_diametre = T_PER.Nom(K)
             Case Mat_Tuy.Multi_Couche
                 For K = 0 To T_MultiC.Øint.Count - 1
                     If Diam <= T_MultiC.Øint(K) Then
                         Exit For
                     End If
                 Next
-                libel_diametre = T_MultiC.Nom(K).ToString
+                libel_diametre = T_MultiC.Nom(K)
             Case Mat_Tuy.PVC_Chloré
                 For K = 0 To T_PVC_C.Øint.Count - 1
                     If Diam <= T_PVC_C.Øint(K) Then
                         Exit For
                     End If
                 Next
-                libel_diametre = T_PVC_C.Nom(K).ToString
+                libel_diametre = T_PVC_C.Nom(K)
         End Select
     End Function
 
