@@ -240,6 +240,7 @@ Partial Module code_calcul
         'Coef correcteur
         If Nb_app <= 1 Then
             MessageBox.Show("Erreur: nombre total d'appareils <= 1", "Module Calcul_Collecteur_EU", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Verif = False
             Exit Sub
         End If
         RT.WriteString("Coefficient correcteur de réseau: " + Reseau.Ycoef.ToString("#"))

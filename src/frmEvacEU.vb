@@ -87,11 +87,7 @@ Public Class frmEvacEU
             Call code_calcul.Calcul_Collecteur_EU(Nb(0), Nb(1), Nb(2), Nb(3), Nb(4), Nb(5), Nb(6), Nb(7), Nb(8), Nb(9), Nb(10), Nb(11), Nb(12), Nb(13),
                                                   DebitEP, RbtnUnitaire.Checked, RbtnPenteImpose.Checked, Pente,
                                                   Diam_col, Debit, V_col, Editeur, Fichier_NotedeCalcul, Verif)
-            ' Calcul_Collecteur_EU sort sans résultat quand il y a moins de deux appareils
-            If Verif = False OrElse Debit = 0 Then
-                Verif = False
-                Exit Sub
-            End If
+            If Verif = False Then Exit Sub
 
             'Affichage des résultats
             With Dgv1
