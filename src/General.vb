@@ -187,6 +187,7 @@ Module General
             Reseau.ΔT_ECS = CDbl(Mots(3))
             Reseau.HMVC = CDbl(Mots(4))
             Reseau.HMVrd = CDbl(Mots(5))
+            If Mots(6) <> "" Then Reseau.VlimIndiv = CDbl(Mots(6))
 
         Catch ex As Exception
             MsgBox("Erreur lors de la lecture du fichier: " & Environment.NewLine &

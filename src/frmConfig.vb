@@ -393,10 +393,10 @@ Public Class frmConfig
             Fichier.WriteLine(Aff.Editeur)
 
             Fichier.WriteLine("formulaire configuration Onglets débits-Pression et boucle ECS")
-            ' All five network values go on one line separated by spaces, with Pr_ES in metres of
+            ' All six network values go on one line separated by spaces, with Pr_ES in metres of
             ' water column. CStr follows the current culture, so decimals may be written with a
             ' comma.
-            Fichier.WriteLine(CStr(Reseau.Pr_ES) & " " & CStr(Reseau.Ycoef) & " " & CStr(Reseau.ΔT_ECS) & " " & CStr(Reseau.HMVC) & " " & CStr(Reseau.HMVrd))
+            Fichier.WriteLine(CStr(Reseau.Pr_ES) & " " & CStr(Reseau.Ycoef) & " " & CStr(Reseau.ΔT_ECS) & " " & CStr(Reseau.HMVC) & " " & CStr(Reseau.HMVrd) & " " & CStr(Reseau.VlimIndiv))
             Fichier.Flush()
         Catch ex As Exception
             MsgBox("Le fichier n'a pas pu être ouvert ou écrit" & Environment.NewLine & "Vérifiez que le nom du fichier et son chemin d'accès soient exact" & Environment.NewLine & Environment.NewLine & "Exception: " & ex.Message, MsgBoxStyle.Exclamation, "Module écriture fichier génération poteau")

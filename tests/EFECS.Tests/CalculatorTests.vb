@@ -16,6 +16,7 @@ Public Class CalculatorTests
         f.Close()
 
         EF_ECS.General.Variables_generales()
+        EF_ECS.General.Reseau = New EF_ECS.Installation
         Menu()
         Assert.Equal("Jean Dupont", EF_ECS.General.Aff.Redacteur)
         Assert.Equal("Ecole Jules Ferry", EF_ECS.General.Aff.Chantier)
