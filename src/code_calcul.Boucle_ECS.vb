@@ -485,7 +485,7 @@ Partial Module code_calcul
                 rtf.WriteString("  Elle est réglée pour une valeur minimale de " + (Reseau.HMVC * 1000).ToString("#,##0") + " mmCE.")
                 rtf.NewLine()
                 ' This uses the whole loop flow, taken from the first supply section.
-                Kv = Reseau._Tuyau(0).Qbcl * 36 / (Sqrt(Reseau.HMVrd * 10))
+                Kv = Reseau._Tuyau(0).Qbcl * 36 / (Sqrt(Reseau.HMVC * 10))
                 rtf.WriteString("  Soit une vanne de réglage avec un Kv le plus proche possible de " + Kv.ToString("#,##0.00"))
                 rtf.NewLine()
                 rtf.WriteEndGroup()

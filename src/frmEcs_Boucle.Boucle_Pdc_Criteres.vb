@@ -488,12 +488,11 @@ Partial Public Class frmEcs_Boucle
     Private Sub Lecture_PdcCommun(ByRef Verif As Boolean)
 
         With General.Reseau
-            ' An invalid valve, preparation or check-valve loss keeps its previous value and shows
-            ' an error marker, but does not set Verif to False. Only ΔT_ECS, HMVC and HMVrd block
-            ' the calculation.
-            If gestionderreur(TxtPdcVanne) Then .PdcVanne = TxtPdcVanne.Text
-            If gestionderreur(TxtPrepECS) Then .PdcPrepECS = TxtPrepECS.Text
-            If gestionderreur(TxtClap) Then .PdcClapet = TxtClap.Text
+            ' An invalid field keeps its previous value, shows an error marker and sets Verif to
+            ' False.
+            If gestionderreur(TxtPdcVanne) Then .PdcVanne = TxtPdcVanne.Text Else Verif = False
+            If gestionderreur(TxtPrepECS) Then .PdcPrepECS = TxtPrepECS.Text Else Verif = False
+            If gestionderreur(TxtClap) Then .PdcClapet = TxtClap.Text Else Verif = False
             If gestionderreur(TxtDtECS) Then
                 .ΔT_ECS = TxtDtECS.Text
             Else
@@ -589,10 +588,9 @@ Partial Public Class frmEcs_Boucle
 
 
         With General.Reseau
-            ' An invalid production temperature or loop dT keeps its previous value without
-            ' setting Verif to False.
-            If gestionderreur(TxtTempProd) Then .TprodECS = TxtTempProd.Text
-            If gestionderreur(TxtdTboucle) Then .dTBoucle = TxtdTboucle.Text
+            ' An invalid field keeps its previous value and sets Verif to False.
+            If gestionderreur(TxtTempProd) Then .TprodECS = TxtTempProd.Text Else Verif = False
+            If gestionderreur(TxtdTboucle) Then .dTBoucle = TxtdTboucle.Text Else Verif = False
             If RbtnProdRetour.Checked = True Then .Type_dT = 2
             If RbtnProdExut.Checked = True Then .Type_dT = 1
 
@@ -608,7 +606,7 @@ Partial Public Class frmEcs_Boucle
                 End If
             ElseIf RbtnDebMinAutre.Checked = True Then
                 ' The per-hour entry is converted to a per-second value: 120 / 3600 = 0.0333.
-                If gestionderreur(TxtDebMin) Then .Qbcl_min = TxtDebMin.Text / 3600
+                If gestionderreur(TxtDebMin) Then .Qbcl_min = TxtDebMin.Text / 3600 Else Verif = False
             End If
 
             'vitesse minimale de circulation de la boucle ECS
@@ -617,7 +615,7 @@ Partial Public Class frmEcs_Boucle
             ElseIf RbtnVminReco.Checked = True Then
                 .Vmin = 0.2
             ElseIf RbtnVminAutre.Checked = True Then
-                If gestionderreur(TxtVmin) Then .Vmin = TxtVmin.Text
+                If gestionderreur(TxtVmin) Then .Vmin = TxtVmin.Text Else Verif = False
             End If
 
             'Type d'organe d'équilibrage de la boucle ECS

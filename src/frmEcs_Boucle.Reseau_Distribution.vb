@@ -503,13 +503,13 @@ Partial Public Class frmEcs_Boucle
                 Try
                     Call Lecture_PdcCommun(Verif)
                     If Verif = False Then
-                        ' On invalid data the tab is selected again so the user stays on it.
-                        Tc1.SelectTab(2)
+                        ' On invalid data the switch is cancelled so the user stays on the tab.
+                        e.Cancel = True
                     End If
 
                 Catch exc As Exception
                     MessageBox.Show("Erreur: " & Environment.NewLine & exc.Message & exc.StackTrace, Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
-                    Tc1.SelectTab(2)
+                    e.Cancel = True
                 End Try
 
 
@@ -518,11 +518,11 @@ Partial Public Class frmEcs_Boucle
                 Try
                     Call Lecture_Crit_Dim(Verif)
                     If Verif = False Then
-                        Tc1.SelectTab(3)
+                        e.Cancel = True
                     End If
                 Catch exc As Exception
                     MessageBox.Show("Erreur: " & Environment.NewLine & exc.Message & exc.StackTrace, Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
-                    Tc1.SelectTab(3)
+                    e.Cancel = True
                 End Try
 
         End Select

@@ -48,6 +48,7 @@ Public Class LoopTests
         Assert.Contains("Pertes thermiques totales du réseau: 335,0 W.", note)
         Assert.Contains("157,76257,76357,76", note.Replace(vbTab, ""))
         Assert.Contains("Hauteur Manométrique Totale HMT  (mCE)3,16", note.Replace(vbTab, ""))
+        Assert.Contains("300 mmCE." & vbLf & "  Soit une vanne de réglage avec un Kv le plus proche possible de 0,33", note)
         Assert.Equal(note, CalculNote(f.BtnCalcul))
 
         FileAnswer = Path.Combine(Environment.CurrentDirectory, "data", "boucle.txt")
@@ -61,7 +62,20 @@ Public Class LoopTests
         f.TxtDtECS.Text = ""
         Click(f.BtnCalcul)
         Assert.Equal("le champ n'a pas été renseigné!!", f.EP1.GetError(f.TxtDtECS))
+        f.Tc1.SelectedIndex = 3
+        Assert.Equal(2, f.Tc1.SelectedIndex)
         f.TxtDtECS.Text = "1"
+        ' Perte de charge de la vanne, puis vitesse minimale « autre » laissées vides: pas de calcul
+        Messages.Clear()
+        f.TxtPdcVanne.Text = ""
+        Click(f.BtnCalcul)
+        Assert.Contains(Messages, Function(m) m.Contains("Pertes de charges communes"))
+        f.TxtPdcVanne.Text = "0,5"
+        f.Tc1.SelectedIndex = 3
+        f.RbtnVminAutre.Checked = True
+        Click(f.BtnCalcul)
+        Assert.Contains(Messages, Function(m) m.Contains("Critères de dimensionnement"))
+        f.RbtnVminReco.Checked = True
         Messages.Clear()
         ' Retour depuis les tronçons vierges, sans lecture; Fichier fait du tronçon aller 2
         f.Tc1.SelectedIndex = 1
