@@ -478,6 +478,7 @@ Partial Module code_calcul
                 'localisation de l'exutoire
                 For Each el As Exutoire In General.Exutoires
                     If troncon.Exut_Type(j - 1) = General.Exutoires.IndexOf(el) + 1 Then
+                        Øcalculé = el.Ø_int
                         troncon.Appareils_Nbre += el.App_nb * troncon.Exut_nbType(j - 1)
 
                         Select Case General.Reseau.Modele_Calcul
@@ -627,6 +628,7 @@ Partial Module code_calcul
                         'localisation de l'exutoire
                         For Each el As Exutoire In General.Exutoires
                             If tron.Exut_Type(j - 1) = General.Exutoires.IndexOf(el) + 1 Then
+                                Øcalculé = el.Ø_int
                                 tron.Appareils_Nbre += el.App_nb * tron.Exut_nbType(j - 1)
 
                                 Select Case General.Reseau.Modele_Calcul

@@ -308,8 +308,8 @@ Partial Public Class frmReseau_EF_ECS
     End Sub
 
     ''' <summary>
-    ''' Validates and saves the tab being left. A failed read sends the user back by reselecting
-    ''' that tab. Case 1 saves nothing here, because sections are saved by the section +/- buttons.
+    ''' Validates and saves the tab being left. A failed read cancels the switch, so the user stays
+    ''' on that tab. Case 1 saves nothing here, because sections are saved by the section +/- buttons.
     ''' </summary>
     Private Sub Tc1_Deselecting(sender As Object, e As TabControlCancelEventArgs) Handles Tc1.Deselecting
         Dim verif As Boolean = True
@@ -323,7 +323,7 @@ Partial Public Class frmReseau_EF_ECS
 
                     '.   .    .    .    .    .    .    .    .    .    .    .
                     If verif = False Then
-                        Tc1.SelectTab(0)
+                        e.Cancel = True
                         Exit Sub
                     End If
 
@@ -357,7 +357,7 @@ Partial Public Class frmReseau_EF_ECS
 
                 Catch ex As Exception
                     MessageBox.Show("Erreur: " & Environment.NewLine & ex.Message & ex.StackTrace, Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
-                    Tc1.SelectTab(0)
+                    e.Cancel = True
                 End Try
 
             Case 1 'onglet réseau
@@ -367,7 +367,7 @@ Partial Public Class frmReseau_EF_ECS
                     'Utilisation de verif pour voir si la lecture et la saisie s'est bien passée
                     Lecture_Car_Reseau(verif)
                     If verif = False Then
-                        Tc1.SelectTab(2)
+                        e.Cancel = True
                         Exit Sub
                     End If
                 Catch ex As Exception
@@ -379,13 +379,13 @@ Partial Public Class frmReseau_EF_ECS
                     Lecture_PdcCommun(verif)
 
                     If verif = False Then
-                        Tc1.SelectTab(3)
+                        e.Cancel = True
                         Exit Sub
                     End If
 
                 Catch ex As Exception
                     MessageBox.Show("Erreur: " & Environment.NewLine & ex.Message & ex.StackTrace, Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
-                    Tc1.SelectTab(3)
+                    e.Cancel = True
                 End Try
 
         End Select
@@ -853,10 +853,11 @@ Partial Public Class frmReseau_EF_ECS
 
     ''' <summary>
     ''' Double-click deletes the selected row and the entries at that same index in the stored
-    ''' section's three lists. A row must be selected. The stored lists are only touched if the
-    ''' section was saved and has that many rows.
+    ''' section's three lists. Without a selected row, or on the new-entry row, nothing is
+    ''' deleted. The stored lists are only touched if the section was saved and has that many rows.
     ''' </summary>
     Private Sub DgvExut_Click(sender As Object, e As EventArgs) Handles DgvExut.DoubleClick
+        If DgvExut.SelectedRows.Count = 0 OrElse DgvExut.SelectedRows.Item(0).IsNewRow Then Exit Sub
         Dim numLigne As Integer = DgvExut.SelectedRows.Item(0).Index
 
         'Modification du DataGridView
@@ -893,7 +894,7 @@ Partial Public Class frmReseau_EF_ECS
                 EP1.SetError(CbMatière, "")
 
                 Try
-                    If Not CbTuyauterie.Items.Count < 1 Then CbTuyauterie.Items.Clear()
+                    If Not CbTuyauterie.Items.Count < 1 Then CbTuyauterie.DataSource = Nothing
                     Select Case CbMatière.SelectedIndex
                         Case 0
                             Dim T_Cu As New Cuivre

@@ -99,6 +99,8 @@ Public Class NetworkTests
         Assert.Equal(1, EF_ECS.General.Exutoires(0)._Poste_eau_nb)
 
         f.RbtnCoefEcole.Checked = True
+        f.Tc1.SelectedIndex = 1 ' coefficient vide: on reste sur l'onglet
+        Assert.Equal(2, f.Tc1.SelectedIndex)
         f.TxtCoefCorrectAutre.Text = "2"
         f.Tc1.SelectedIndex = 1
         Assert.Equal(2.0, EF_ECS.General.Reseau.Ycoef)
@@ -146,6 +148,11 @@ Public Class NetworkTests
         Click(f.BtnTrPlus)
         Section(f, "1", "5", "3", "Exutoire n°1", "1")
         Assert.Contains("Exutoire de type n°1", CalculNote(f.BtnCalcul))
+        ' Double-clic sur la ligne de saisie: rien n'est supprimé
+        f.DgvExut.ClearSelection()
+        f.DgvExut.Rows(1).Selected = True
+        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.DgvExut, {EventArgs.Empty})
+        Assert.Equal(2, f.DgvExut.Rows.Count)
         Assert.DoesNotContain(Messages, Function(m) m.Contains("Erreur"))
         f.Close()
     End Sub
@@ -197,5 +204,34 @@ Public Class NetworkTests
         Assert.Contains("Collecteur 3", note)
         Assert.DoesNotContain(Messages, Function(m) m.Contains("Erreur"))
         f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Collector_pipe_with_one_fixture_takes_the_diameter_of_its_own_outlet()
+        ' 1 se partage en 2 et 3, 3 en 4 et 5, 4 en 6 et 7: le collecteur va de 4 à 1. La colonne 2
+        ' porte une baignoire (13 mm); un évier (12 mm) est sur la sortie 4, puis sur le tronçon 3
+        For Each tronçon In {4, 3}
+            NewRunFolder()
+            Dim f = Open(Of EF_ECS.frmReseau_EF_ECS)(Menu().BtnDimEF)
+            f.Cb1App.SelectedIndex = 3 ' évier
+            f.CbExutMat.SelectedIndex = 1
+            Click(f.BtnExutPlus)
+            f.Cb1App.SelectedIndex = 0 ' baignoire
+            f.CbExutMat.SelectedIndex = 1
+            f.Tc1.SelectedIndex = 1
+            Dim amonts = {"", "1", "1", "3", "3", "4", "4"}
+            For n = 1 To amonts.Length
+                If n = 2 Then
+                    Section(f, amonts(n - 1), "5", "0", "Exutoire n°2", "1")
+                ElseIf n = tronçon Then
+                    Section(f, amonts(n - 1), "5", "0", "Exutoire n°1", "1")
+                Else
+                    Section(f, amonts(n - 1), "5", "0")
+                End If
+                Click(f.BtnTrPlus)
+            Next
+            Assert.Contains(tronçon & " - " & amonts(tronçon - 1) & "10,201,0000,201,7712,014x1", CalculNote(f.BtnCalcul).Replace(vbTab, ""))
+            f.Close()
+        Next
     End Sub
 End Class
